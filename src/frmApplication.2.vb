@@ -18,7 +18,7 @@ Partial Public Class frmApplication
         End
     End Sub
 
-    Private Sub mnuOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuOpen.Click
         OpenFileDialog1.Filter = "Sizing Files (*.vta)|*.vta"
         Dim iResponse As MsgBoxResult
 
@@ -48,7 +48,7 @@ Partial Public Class frmApplication
         End If
     End Sub
 
-    Private Sub mnuSaveFile_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuSaveFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSaveFile.Click
 
         If cboFluidType.Text = "Steam" Then
             Select Case cboFluid.Text
@@ -85,7 +85,7 @@ Partial Public Class frmApplication
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then StoreApplicationData(SaveFileDialog1.FileName.ToString())
     End Sub
 
-    Private Sub ToolBar1_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs)
+    Private Sub ToolBar1_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBar1.ButtonClick
         Dim sButtonTag As String = CStr(e.Button.Tag)
         Dim iResponse As MsgBoxResult
         Dim frmGas As frmOtherGas
@@ -151,24 +151,24 @@ Partial Public Class frmApplication
         End Select
     End Sub
 
-    Private Sub frmApplication_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmApplication_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         tmrSplash.Enabled = True
         mnuSizingHelp.Text = "Lansato Sizer Help..."
 
         Dim sIconPath As String = Application.StartupPath & "\Icons\SpecifyMeter.ico"
         ' Each icon is loaded from the Icons folder beside the executable; the Bitmap constructor
         ' throws if a file is missing.
-        Dim bmpIcon As Bitmap = New Bitmap(sIconPath.ToString())
+        Dim bmpIcon As Bitmap = New Bitmap(sIconPath.Replace("\", "/"))
         btnSpecifyMeter.Image = bmpIcon
 
         sIconPath = Application.StartupPath & "\Icons\SizeMeter.ico"
-        bmpIcon = New Bitmap(sIconPath.ToString())
+        bmpIcon = New Bitmap(sIconPath.Replace("\", "/"))
         btnSizeMeters.Image = bmpIcon
 
         Me.Icon = New System.Drawing.Icon(Application.StartupPath & "\Icons\MeterSmall.ico")
 
         sIconPath = Application.StartupPath & "\Icons\MeterSmall.ico"
-        bmpIcon = New Bitmap(sIconPath.ToString())
+        bmpIcon = New Bitmap(sIconPath.Replace("\", "/"))
         ' RemoveAt(10) followed by Add swaps out the image at index 10 by appending the new one at
         ' the end, so every image after 10 moves down one index. The list must already hold at
         ' least 11 images or RemoveAt throws.
@@ -226,7 +226,7 @@ Partial Public Class frmApplication
 
     'This event handles the selection of fluid type form the fluid type combo box
     '----------------------------------------------------------------------------
-    Private Sub cboFluidType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboFluidType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFluidType.SelectedIndexChanged
         Dim sSelectedFluid As String
 
         ' The list is cleared first so each fluid type's entries replace the previous type's
@@ -307,7 +307,7 @@ Partial Public Class frmApplication
 
     'This event handles the selection of the DIP/DIN pipe types
     '----------------------------------------------------------
-    Private Sub cboTypeOfPipe_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTypeOfPipe_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTypeOfPipe.SelectedIndexChanged
 
         SetupPipeTypes()
 
@@ -588,7 +588,7 @@ Partial Public Class frmApplication
 
     'This section handles the setup based on selected NPS, actual OD and schedule combo box
     '--------------------------------------------------------------------------------------
-    Private Sub cboPipeOD_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPipeOD_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPipeOD.SelectedIndexChanged
         Dim dsInfo As New DataSet
         Dim dvInfo As New DataView
         Dim iRecords As Integer

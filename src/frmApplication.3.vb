@@ -79,7 +79,7 @@ Partial Public Class frmApplication
 
     End Sub
 
-    Private Sub txtInsideDiameter_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtInsideDiameter_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtInsideDiameter.Validating
 
         Dim tmpInsideDia As Double
 
@@ -605,7 +605,7 @@ Partial Public Class frmApplication
 
     End Sub
 
-    Private Sub mnuNew_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuNew.Click
 
         Dim msgResults As MsgBoxResult
 
@@ -698,7 +698,7 @@ Partial Public Class frmApplication
     ''' For the two saturated cases, only one of temperature or pressure is entered. The other range
     ''' is disabled and cleared so stale values are not used. Every other fluid re-enables both.
     ''' </summary>
-    Private Sub cboFluid_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboFluid_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboFluid.SelectedIndexChanged
 
         Select Case cboFluid.Text
 
@@ -802,7 +802,7 @@ Partial Public Class frmApplication
     ''' A minimum equal to the nominal is accepted. Comparison is skipped while the nominal field is
     ''' blank.
     ''' </summary>
-    Private Sub txtFlowRateMin_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtFlowRateMin_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtFlowRateMin.Validating
 
         Dim tmpFlowRateMin As Double
 

@@ -5,7 +5,7 @@ Partial Public Class frmApplication
     Friend WithEvents gbProcessConditions As System.Windows.Forms.GroupBox
     Friend WithEvents btnCustomer As System.Windows.Forms.Button
 
-    Private Sub txtFlowRateNom_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtFlowRateNom_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtFlowRateNom.Validating
         Dim ToBeTested As Double
         Try
             ' Converting first sends non-numeric or empty text straight to the Catch block.
@@ -54,7 +54,7 @@ Partial Public Class frmApplication
         End Try
     End Sub
 
-    Private Sub txtFlowRateMax_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtFlowRateMax_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtFlowRateMax.Validating
         Dim ToBeTested As Double
         Try
             ToBeTested = CDbl(txtFlowRateMax.Text)
@@ -84,7 +84,7 @@ Partial Public Class frmApplication
     ''' Temperature and pressure boxes only check that the text converts to Double. Their minimum,
     ''' nominal and maximum are never compared with each other.
     ''' </summary>
-    Private Sub txtTemperatureMin_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtTemperatureMin_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtTemperatureMin.Validating
         Dim ToBeTested As Double
         Try
             ToBeTested = CDbl(txtTemperatureMin.Text)
@@ -103,7 +103,7 @@ Partial Public Class frmApplication
         End Try
     End Sub
 
-    Private Sub txtTemperatureNom_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtTemperatureNom_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtTemperatureNom.Validating
         Dim ToBeTested As Double
         Try
             ToBeTested = CDbl(txtTemperatureNom.Text)
@@ -122,7 +122,7 @@ Partial Public Class frmApplication
         End Try
     End Sub
 
-    Private Sub txtTemperatureMax_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtTemperatureMax_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtTemperatureMax.Validating
         Dim ToBeTested As Double
         Try
             ToBeTested = CDbl(txtTemperatureMax.Text)
@@ -141,7 +141,7 @@ Partial Public Class frmApplication
         End Try
     End Sub
 
-    Private Sub txtPressureMin_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtPressureMin_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtPressureMin.Validating
         Dim ToBeTested As Double
         Try
             ToBeTested = CDbl(txtPressureMin.Text)
@@ -160,7 +160,7 @@ Partial Public Class frmApplication
         End Try
     End Sub
 
-    Private Sub txtPressureNom_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtPressureNom_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtPressureNom.Validating
         Dim ToBeTested As Double
         Try
             ToBeTested = CDbl(txtPressureNom.Text)
@@ -200,7 +200,7 @@ Partial Public Class frmApplication
 
     ' Invoked when the Add/Edit Fluid or Application button is
     '  clicked to determine which action to take.
-    Private Sub btnAddEditFluid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAddEditFluid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddEditFluid.Click
         ResetForm()
     End Sub
 
@@ -248,7 +248,7 @@ Partial Public Class frmApplication
                 btnAddEditFluid.Text = "Add/Edit Fluid"
                 ' Image.FromFile throws if the icon file is missing under the startup folder, and
                 ' the rest of the layout switch is then skipped.
-                btnAddEditFluid.Image = Image.FromFile(Application.StartupPath() & "\Icons\fluid.ico")
+                btnAddEditFluid.Image = Image.FromFile(Application.StartupPath() & "/Icons/fluid.ico")
                 ' In this mode the button stays disabled for every fluid type other than Other Gas
                 ' and Other Liquid, including Liquified Gas.
                 If (cboFluidType.Text = "Other Gas") Or (cboFluidType.Text = "Other Liquid") Then

@@ -26,7 +26,7 @@ Partial Public Class frmApplication
     ''' This keeps the nominal at or above the minimum. For example, a minimum of 50 with a nominal
     ''' of 40 sets the nominal to 50. An empty minimum changes nothing.
     ''' </summary>
-    Private Sub txtFlowRateMin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateMin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateMin.LostFocus
         Try
             If Trim(txtFlowRateMin.Text) <> "" Then
                 If CDbl(txtFlowRateMin.Text) > CDbl(txtFlowRateNom.Text) Then
@@ -46,7 +46,7 @@ Partial Public Class frmApplication
     ''' This keeps the maximum at or above the nominal. An empty nominal is filled from the maximum
     ''' instead. If the maximum is not a number, the catch copies the nominal into it.
     ''' </summary>
-    Private Sub txtFlowRateNom_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateNom_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateNom.LostFocus
         Try
             If Trim(txtFlowRateNom.Text) <> "" Then
                 If CDbl(txtFlowRateNom.Text) > CDbl(txtFlowRateMax.Text) Then
@@ -65,14 +65,14 @@ Partial Public Class frmApplication
 
 #Region " Form - Temperature Events "
 
-    Private Sub txtTemperatureMin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureMin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureMin.LostFocus
         Try
         Catch
             txtTemperatureNom.Text = txtTemperatureMin.Text
         End Try
     End Sub
 
-    Private Sub txtTemperatureNom_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureNom_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureNom.LostFocus
         Try
         Catch
             txtTemperatureMax.Text = txtTemperatureNom.Text
@@ -83,7 +83,7 @@ Partial Public Class frmApplication
 
 #Region " Form - Pressure Events "
 
-    Private Sub txtPressureMin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPressureMin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPressureMin.LostFocus
         Try
         Catch
             txtPressureNom.Text = txtPressureMin.Text
@@ -92,7 +92,7 @@ Partial Public Class frmApplication
 
     End Sub
 
-    Private Sub txtPressureNom_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPressureNom_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPressureNom.LostFocus
         Try
         Catch
             txtPressureMax.Text = txtPressureNom.Text
@@ -111,15 +111,15 @@ Partial Public Class frmApplication
         UpdateCalculatedData()
     End Sub
 
-    Private Sub cboTemperatureUnits_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTemperatureUnits_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTemperatureUnits.SelectedIndexChanged
         UpdateCalculatedData()
     End Sub
 
-    Private Sub cboPressureUnit_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPressureUnit_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPressureUnit.SelectedIndexChanged
         UpdateCalculatedData()
     End Sub
 
-    Private Sub cboAbsoluteGuage_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboAbsoluteGuage_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboAbsoluteGuage.SelectedIndexChanged
         UpdateCalculatedData()
     End Sub
 
@@ -127,7 +127,7 @@ Partial Public Class frmApplication
 
 #Region " Form - Closing Event "
 
-    Private Sub frmApplication_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmApplication_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         'Destroy all the CLASS objects.
         cApplication = Nothing
         cDefaults = Nothing
@@ -147,7 +147,7 @@ Partial Public Class frmApplication
 
 #Region " Form - Pipe Unit Event Handlers "
 
-    Private Sub cboPipeUnit_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPipeUnit_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPipeUnit.SelectedIndexChanged
         Try
             ' Any exception from UpdateCalculatedData is discarded, so the selection change always
             ' completes.
@@ -177,11 +177,11 @@ Partial Public Class frmApplication
     ''' Every edit marks the application as changed. LoadFromDatabase checks this flag and offers to
     ''' save before replacing the data.
     ''' </summary>
-    Private Sub txtFlowRateMax_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateMax_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateMax.TextChanged
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub txtTemperatureMax_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureMax_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureMax.TextChanged
         bApplicationChangesMade = True
     End Sub
 
@@ -189,23 +189,23 @@ Partial Public Class frmApplication
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub txtFlowRateNom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateNom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateNom.TextChanged
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub txtTemperatureNom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureNom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureNom.TextChanged
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub txtPressureNom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPressureNom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPressureNom.TextChanged
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub txtTemperatureMin_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureMin_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureMin.TextChanged
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub txtPressureMin_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPressureMin_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPressureMin.TextChanged
         bApplicationChangesMade = True
     End Sub
 
@@ -213,7 +213,7 @@ Partial Public Class frmApplication
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub txtApplicationName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtApplicationName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtApplicationName.TextChanged
         bApplicationChangesMade = True
     End Sub
 
@@ -221,7 +221,7 @@ Partial Public Class frmApplication
 
 #Region " Form - GotFocus Events "
 
-    Private Sub txtApplicationName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtApplicationName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtApplicationName.GotFocus
 
         sbStatus.Panels(0).Text = "Enter a name for the application"
         sbStatus.Panels(1).Text = "Next, Select a fluid"
@@ -236,7 +236,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = True
     End Sub
 
-    Private Sub cboFluidType_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboFluidType_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFluidType.GotFocus
         sbStatus.Panels(0).Text = "Select a type of fluid from the list"
         sbStatus.Panels(1).Text = "Next, Select a specific fluid, or set the pipe size"
         ' Combo boxes switch the clipboard commands off, both on the toolbar and in the menu.
@@ -248,7 +248,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = False
     End Sub
 
-    Private Sub cboTypeOfPipe_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTypeOfPipe_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTypeOfPipe.GotFocus
         sbStatus.Panels(0).Text = "Select a type of pipe"
         sbStatus.Panels(1).Text = "Next, set the size of the pipe"
         ToolBar1.Buttons(8).Enabled = False
@@ -259,7 +259,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = False
     End Sub
 
-    Private Sub cboPipeOD_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPipeOD_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPipeOD.GotFocus
         sbStatus.Panels(0).Text = "Find the ID of your pipe"
         sbStatus.Panels(1).Text = "Next, select the pipe schedule"
         ToolBar1.Buttons(8).Enabled = False
@@ -270,7 +270,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = False
     End Sub
 
-    Private Sub cboPipeSchedule_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPipeSchedule_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPipeSchedule.GotFocus
         sbStatus.Panels(0).Text = "Set the pipe schedule"
         sbStatus.Panels(1).Text = "Next, enter the process parameters"
         ToolBar1.Buttons(8).Enabled = False
@@ -281,7 +281,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = False
     End Sub
 
-    Private Sub txtFlowRateMin_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateMin_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateMin.GotFocus
         sbStatus.Panels(0).Text = "Enter the minimum flow rate"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         ' Selecting all the text lets a typed value replace the old one instead of being appended
@@ -295,7 +295,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = True
     End Sub
 
-    Private Sub txtFlowRateNom_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateNom_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateNom.GotFocus
         sbStatus.Panels(0).Text = "Enter the nominal flow rate"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         txtFlowRateNom.SelectAll()
@@ -307,7 +307,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = True
     End Sub
 
-    Private Sub txtFlowRateMax_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateMax_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateMax.GotFocus
         sbStatus.Panels(0).Text = "Enter the maximum flow rate"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         txtFlowRateMax.SelectAll()
@@ -330,7 +330,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = False
     End Sub
 
-    Private Sub txtTemperatureMin_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureMin_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureMin.GotFocus
         sbStatus.Panels(0).Text = "Enter the minimum temperature"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         txtTemperatureMin.SelectAll()
@@ -342,7 +342,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = True
     End Sub
 
-    Private Sub txtTemperatureNom_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureNom_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureNom.GotFocus
         sbStatus.Panels(0).Text = "Enter the nominal temperature"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         ' An empty nominal starts from the minimum's text. SelectAll follows, so the user can
@@ -357,7 +357,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = True
     End Sub
 
-    Private Sub txtTemperatureMax_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureMax_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureMax.GotFocus
         sbStatus.Panels(0).Text = "Enter the maximum temperature"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         ' An empty maximum starts from the nominal's text, which may itself have been copied from
@@ -372,7 +372,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = True
     End Sub
 
-    Private Sub cboTemperatureUnits_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTemperatureUnits_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTemperatureUnits.GotFocus
         sbStatus.Panels(0).Text = "Choose the temperature units"
         sbStatus.Panels(1).Text = "Next, enter the pressures"
         ToolBar1.Buttons(8).Enabled = False
@@ -383,7 +383,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = False
     End Sub
 
-    Private Sub txtPressureMin_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPressureMin_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPressureMin.GotFocus
         sbStatus.Panels(0).Text = "Enter the minimum pressure"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         txtPressureMin.SelectAll()
@@ -395,7 +395,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = True
     End Sub
 
-    Private Sub txtPressureNom_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPressureNom_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPressureNom.GotFocus
         sbStatus.Panels(0).Text = "Enter the nominal pressure"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         ' An empty nominal pressure starts from the minimum pressure's text.
@@ -425,7 +425,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = True
     End Sub
 
-    Private Sub cboPressureUnit_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPressureUnit_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPressureUnit.GotFocus
         sbStatus.Panels(0).Text = "Choose the pressure units"
         sbStatus.Panels(1).Text = "Next, click the Size Meter button"
         ToolBar1.Buttons(8).Enabled = False
@@ -436,7 +436,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = False
     End Sub
 
-    Private Sub cboAbsoluteGuage_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboAbsoluteGuage_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboAbsoluteGuage.GotFocus
         sbStatus.Panels(0).Text = "Choose the pressure units"
         sbStatus.Panels(1).Text = "Next, click the Size Meter button"
         ToolBar1.Buttons(8).Enabled = False
@@ -469,7 +469,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = False
     End Sub
 
-    Private Sub txtInsideDiameter_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtInsideDiameter_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtInsideDiameter.GotFocus
         sbStatus.Panels(0).Text = "Enter the inside diameter of the pipe"
         sbStatus.Panels(1).Text = "Next, enter the process parameters"
         txtInsideDiameter.SelectAll()
@@ -493,7 +493,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = True
     End Sub
 
-    Private Sub cboPipeUnit_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPipeUnit_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPipeUnit.GotFocus
         sbStatus.Panels(0).Text = "Select the pipe dimension units"
         sbStatus.Panels(1).Text = "Next, enter the process parameters"
         ToolBar1.Buttons(8).Enabled = False

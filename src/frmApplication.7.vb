@@ -199,7 +199,7 @@ Partial Public Class frmApplication
 
     End Sub
 
-    Private Sub btnSizeMeters_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSizeMeters.Click
+    Private Sub btnSizeMeters_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSizeMeters.Click, mnuSizeMeters.Click
 
         Try
             CollectApplicationData()
@@ -269,7 +269,7 @@ Partial Public Class frmApplication
         btnAddEditFluid.Text = "Application"
         ' FromFile throws if the icon is missing. The caller's handler then reports it, although
         ' the grid is already filled by this point.
-        btnAddEditFluid.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Icons\application.ico")
+        btnAddEditFluid.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/Icons/application.ico")
         btnAddEditFluid.Enabled = True
 
         btnCustomer.Visible = False
@@ -389,11 +389,11 @@ Partial Public Class frmApplication
 
     End Sub
 
-    Private Sub cboFluidType_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboFluidType_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFluidType.Click
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub cboFluid_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboFluid_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFluid.Click
         bApplicationChangesMade = True
     End Sub
 
@@ -405,7 +405,7 @@ Partial Public Class frmApplication
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub cboTypeOfPipe_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTypeOfPipe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTypeOfPipe.Click
         bApplicationChangesMade = True
     End Sub
 

@@ -19,7 +19,7 @@ Partial Public Class frmApplication
 
 #Region "Application Control Code"
 
-    Private Sub cboPipeSchedule_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPipeSchedule_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPipeSchedule.SelectedIndexChanged
         Dim drvPipeInside As DataView = New DataView()
         Dim dtsInsideDiameter As DataSet = New DataSet()
         Dim strPipeInside As String = "SELECT pipeschedule.* FROM pipeschedule "
@@ -51,15 +51,15 @@ Partial Public Class frmApplication
 
     End Sub
 
-    Private Sub cboPipeSchedule_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPipeSchedule_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPipeSchedule.Click
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub txtInsideDiameter_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtInsideDiameter_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtInsideDiameter.TextChanged
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub cboPipeUnit_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPipeUnit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPipeUnit.Click
         bApplicationChangesMade = True
     End Sub
 
@@ -71,15 +71,15 @@ Partial Public Class frmApplication
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub cboTemperatureUnits_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTemperatureUnits_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTemperatureUnits.Click
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub cboPressureUnit_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPressureUnit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPressureUnit.Click
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub cboAbsoluteGuage_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboAbsoluteGuage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboAbsoluteGuage.Click
         bApplicationChangesMade = True
     End Sub
 
@@ -179,17 +179,17 @@ Partial Public Class frmApplication
     Private Sub fgSizedMeters_ClickEvent(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub txtFlowRateMin_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateMin_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateMin.TextChanged
         bApplicationChangesMade = True
 
     End Sub
 
-    Private Sub mnuPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPrint.Click
         Dim frmPrintSummary As VortexSizer.frmPrint
         Dim returnValue As Windows.Forms.DialogResult
         frmPrintSummary = New VortexSizer.frmPrint
         Dim strMessage As String
-        Dim intMessage As MsgBoxResult = CType(CInt(" "), MsgBoxResult)
+        Dim intMessage As MsgBoxResult
 
         frmPrintSummary.PrintCustomerData(colSpecifiedMeters)
         returnValue = frmPrintSummary.PrintDialog1.ShowDialog
@@ -214,7 +214,7 @@ Partial Public Class frmApplication
         frmPrintSummary.Dispose()
     End Sub
 
-    Private Sub mnuPrintPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuPrintPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPrintPreview.Click
         Dim frmPrintSummary As VortexSizer.frmPrint
         frmPrintSummary = New VortexSizer.frmPrint
         With frmPrintSummary
@@ -271,7 +271,7 @@ Partial Public Class frmApplication
         SetupOtherLiquid()
     End Sub
 
-    Private Sub txtApplicationName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtApplicationName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtApplicationName.LostFocus
         ' Any failure while storing the name is ignored. The text box keeps its value, but
         ' cApplication is not updated.
         Try
@@ -321,7 +321,7 @@ Partial Public Class frmApplication
         frmPrintPreferences.Dispose()
     End Sub
 
-    Private Sub frmApplication_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub frmApplication_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Dim intMessage As MsgBoxResult
 
         ' Only Yes and No are offered, so the form always closes. Choosing No discards the
@@ -344,7 +344,7 @@ Partial Public Class frmApplication
         SetupSpecifyForm()
     End Sub
 
-    Private Sub frmApplication_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs)
+    Private Sub frmApplication_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles MyBase.HelpRequested
         System.Windows.Forms.MessageBox.Show("Help files are not currently available.")
     End Sub
 
@@ -364,7 +364,7 @@ Partial Public Class frmApplication
 
     End Sub
 
-    Private Sub cboFluid_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboFluid_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFluid.GotFocus
         ' Toolbar buttons 8 to 10 are disabled together with the Cut, Copy and Paste menu items.
         ' The GotFocus handlers below repeat the same six steps for their controls.
         ToolBar1.Buttons(8).Enabled = False
@@ -384,7 +384,7 @@ Partial Public Class frmApplication
         Me.mnuPaste.Enabled = False
     End Sub
 
-    Private Sub fgSizedMeters_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub fgSizedMeters_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvSizedMeters.GotFocus
         ToolBar1.Buttons(8).Enabled = False
         ToolBar1.Buttons(9).Enabled = False
         ToolBar1.Buttons(10).Enabled = False
@@ -402,7 +402,7 @@ Partial Public Class frmApplication
         Me.mnuPaste.Enabled = False
     End Sub
 
-    Private Sub btnAddEditFluid_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnAddEditFluid_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddEditFluid.GotFocus
         ToolBar1.Buttons(8).Enabled = False
         ToolBar1.Buttons(9).Enabled = False
         ToolBar1.Buttons(10).Enabled = False
@@ -506,12 +506,12 @@ Partial Public Class frmApplication
 
     End Sub
 
-    Private Sub mnuDatabaseLoad_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuDatabaseLoad_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDatabaseLoad.Click
         LoadFromDatabase()
     End Sub
 
 
-    Private Sub frmApplication_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmApplication_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' While the splash is visible, it is brought back above the main form each time the main
         ' form is activated.
         If fmSplash.Visible Then
@@ -532,7 +532,7 @@ Partial Public Class frmApplication
 
     End Sub
 
-    Private Sub txtFlowRateMax_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateMax_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateMax.LostFocus
         Try
             ' Max flow is never left below nominal; with nominal 50 and max 40, max becomes 50. A
             ' blank max, or text that CDbl cannot read in either box, also copies nominal into
@@ -551,7 +551,7 @@ Partial Public Class frmApplication
         End Try
     End Sub
 
-    Private Sub txtTemperatureMax_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureMax_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureMax.LostFocus
         Try
 
         Catch

@@ -73,8 +73,7 @@ Partial Public Class frmOptions
 #Region "OK Button_Click"
     '/-------------------------------------------------------------------------------------
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
-        ' ChangeDefaultValues runs only after a digit-format edit has set bHasChanges. Other field
-        ' changes alone do not trigger it.
+        ' ChangeDefaultValues runs only after an edit has set bHasChanges.
         If bHasChanges Then ChangeDefaultValues()
         btnOK.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
@@ -126,6 +125,154 @@ Partial Public Class frmOptions
         End If
     End Sub
 
+#End Region
+
+#Region " Load, Apply and Save"
+    ''' <summary>
+    ''' Fills the unit lists from units.mdb and shows the current defaults.
+    ''' </summary>
+    Private Sub frmOptions_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        FillUnitCombos("density", cboDensity)
+        FillUnitCombos("viscosity", cboViscosity)
+        FillUnitCombos("length", cboVelocityLength)
+        FillUnitCombos("timebase", cboVelocityTime)
+        FillUnitCombos("pressure", cboPressureDrop, cboStandardPressure, cboNormalPressure, cboAveragePressure)
+        FillUnitCombos("temperature", cboStandardTemperature, cboNormalTemperature)
+        cboDigitsType.Items.AddRange(New Object() {"Flow Rate", "Length", "Mass", "Pressure", "Temperature", "Volume", "Area", "Density", "Velocity", "Viscosity", "Unitless", "Percentage"})
+        cboDigitsFormat.Items.AddRange(New Object() {"0", "0.0", "0.00", "0.000", "0.0000", "#,##0", "#,##0.00"})
+
+        cboDensity.Text = cDefaults.OutputDensity
+        cboViscosity.Text = cDefaults.OutputViscosity
+        cboVelocityLength.Text = cDefaults.OutputVelocityLength
+        cboVelocityTime.Text = cDefaults.OutputVelocityTime
+        cboPressureDrop.Text = cDefaults.OutputPressureDrop
+        txtStandardTemperature.Text = cDefaults.StandardCondTemperatureValue
+        cboStandardTemperature.Text = cDefaults.StandardCondTemperatureUnit
+        txtStandardPressure.Text = cDefaults.StandardCondPressureValue
+        cboStandardPressure.Text = cDefaults.StandardCondPressureUnit
+        txtNormalTemperature.Text = cDefaults.NormalCondTemperatureValue
+        cboNormalTemperature.Text = cDefaults.NormalCondTemperatureUnit
+        txtNormalPressure.Text = cDefaults.NormalCondPressureValue
+        cboNormalPressure.Text = cDefaults.NormalCondPressureUnit
+        txtAveragePressure.Text = cDefaults.BarometricPressureValue
+        cboAveragePressure.Text = cDefaults.BarometricPressureUnit
+        cboDigitsType.Text = cDefaults.DisplayDigitsType
+        ' Showing the current values is no change.
+        bHasChanges = False
+    End Sub
+
+    Private Sub FillUnitCombos(ByVal sTable As String, ByVal ParamArray cboUnits() As System.Windows.Forms.ComboBox)
+        Dim dsUnits As New DataSet
+        Dim dvUnits As New DataView
+
+        GetAllDatabaseTableInfo(OleDbConUnits, OleDbDaUnits, dsUnits, sTable)
+        dvUnits.Table = dsUnits.Tables(sTable)
+        dvUnits.Sort = "keyorder ASC"
+        For Each cboUnit As System.Windows.Forms.ComboBox In cboUnits
+            For i As Integer = 0 To dvUnits.Count - 1
+                cboUnit.Items.Add(dvUnits.Item(i).Item("abbrv"))
+            Next
+        Next
+        dsUnits.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Takes the values into cDefaults and cApplication, then writes them to the defaults row of
+    ''' defaults.mdb, so the next start reads them.
+    ''' </summary>
+    Private Sub ChangeDefaultValues()
+        Dim dsDefaults As New DataSet
+        Dim sColumns As New List(Of String)
+
+        UpdateDefaults()
+
+        GetAllDatabaseTableInfo(OleDbConDefaults, OleDbDaDefaults, dsDefaults, "defaults")
+        With dsDefaults.Tables("defaults")
+            OleDbUpdateCommand2.Parameters.Clear()
+            For Each dcColumn As DataColumn In .Columns
+                If dcColumn.ColumnName <> "Index" Then
+                    .Rows(0).Item(dcColumn) = CallByName(cDefaults, dcColumn.ColumnName, CallType.Get)
+                    sColumns.Add(dcColumn.ColumnName & " = ?")
+                    OleDbUpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter(dcColumn.ColumnName, System.Data.OleDb.OleDbType.VarWChar, 50, dcColumn.ColumnName))
+                End If
+            Next
+            OleDbUpdateCommand2.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_Index", System.Data.OleDb.OleDbType.[Integer], 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "Index", System.Data.DataRowVersion.Original, Nothing))
+            OleDbUpdateCommand2.CommandText = "UPDATE defaults SET " & String.Join(", ", sColumns.ToArray()) & " WHERE ([Index] = ?)"
+        End With
+        Try
+            OleDbDaDefaults.Update(dsDefaults, "defaults")
+        Catch err As Exception
+            MsgBox("Could not update data table." & vbCr & err.Message, MsgBoxStyle.Critical, "Table Update Error")
+        End Try
+        dsDefaults.Dispose()
+        bHasChanges = False
+    End Sub
+
+    Private Sub btnApply_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnApply.Click
+        If bHasChanges Then ChangeDefaultValues()
+    End Sub
+
+    Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The three defaults buttons put back the values stored in defaults.mdb.
+    ''' </summary>
+    Private Function ReadStoredDefaults() As DataRow
+        Dim dsDefaults As New DataSet
+        GetAllDatabaseTableInfo(OleDbConDefaults, OleDbDaDefaults, dsDefaults, "defaults")
+        Return dsDefaults.Tables("defaults").Rows(0)
+    End Function
+
+    Private Sub btnStandardDefault_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnStandardDefault.Click
+        Dim drStored As DataRow = ReadStoredDefaults()
+        txtStandardTemperature.Text = drStored.Item("StandardCondTemperatureValue")
+        cboStandardTemperature.Text = drStored.Item("StandardCondTemperatureUnit")
+        txtStandardPressure.Text = drStored.Item("StandardCondPressureValue")
+        cboStandardPressure.Text = drStored.Item("StandardCondPressureUnit")
+    End Sub
+
+    Private Sub btnNormalDefaults_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNormalDefaults.Click
+        Dim drStored As DataRow = ReadStoredDefaults()
+        txtNormalTemperature.Text = drStored.Item("NormalCondTemperatureValue")
+        cboNormalTemperature.Text = drStored.Item("NormalCondTemperatureUnit")
+        txtNormalPressure.Text = drStored.Item("NormalCondPressureValue")
+        cboNormalPressure.Text = drStored.Item("NormalCondPressureUnit")
+    End Sub
+
+    Private Sub btnAvgPressureDefaults_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAvgPressureDefaults.Click
+        Dim drStored As DataRow = ReadStoredDefaults()
+        txtAveragePressure.Text = drStored.Item("BarometricPressureValue")
+        cboAveragePressure.Text = drStored.Item("BarometricPressureUnit")
+    End Sub
+#End Region
+
+#Region " Change and Validation Methods"
+    ''' <summary>
+    ''' The format box shows the format of the value type chosen.
+    ''' </summary>
+    Private Sub cboDigitsType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboDigitsType.SelectedIndexChanged
+        cboDigitsFormat.Text = CallByName(cDefaults, Replace(cboDigitsType.Text, " ", "") & "DisplayDigitsFormat", CallType.Get)
+    End Sub
+
+    Private Sub Field_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboDensity.SelectedIndexChanged, cboDigitsFormat.SelectedIndexChanged, cboPressureDrop.SelectedIndexChanged, cboStandardTemperature.SelectedIndexChanged, cboVelocityLength.SelectedIndexChanged, cboVelocityTime.SelectedIndexChanged, cboViscosity.SelectedIndexChanged, txtAveragePressure.TextChanged, txtNormalPressure.TextChanged, txtNormalTemperature.TextChanged, txtStandardPressure.TextChanged, txtStandardTemperature.TextChanged
+        bHasChanges = True
+    End Sub
+
+    ''' <summary>
+    ''' A value that is not a number is refused, as on the main form.
+    ''' </summary>
+    Private Sub Value_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtAveragePressure.Validating, txtNormalPressure.Validating, txtNormalTemperature.Validating, txtStandardPressure.Validating, txtStandardTemperature.Validating
+        Dim txtValue As System.Windows.Forms.TextBox = CType(sender, System.Windows.Forms.TextBox)
+        If IsNumeric(txtValue.Text) Then
+            txtValue.BackColor = Color.White
+        Else
+            MsgBox("The value must be a number.", MsgBoxStyle.Critical, "Value Error")
+            e.Cancel = True
+            txtValue.BackColor = Color.Yellow
+        End If
+    End Sub
 #End Region
 
 End Class

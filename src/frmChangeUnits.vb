@@ -1,0 +1,3 @@
+Public Class frmChangeUnits
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmPrintPreferences
+    Inherits System.Windows.Forms.Form
+End Class
