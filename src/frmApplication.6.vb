@@ -661,11 +661,11 @@ Partial Public Class frmApplication
                 cApplication.cProcessCondMax.GetApplicationProcessParameters(OleDbConNewApps, OleDbDaNewApps, cApplication.ApplicationIndex, 3)
 
                 'Now get the property information
-                If cApplication.ApplicationName = "Other Gas" Then
+                If cApplication.ApplicationFluidType = "Other Gas" Then
                     Call SetupOtherGasProperties(OleDbConFluid, OleDbDaOtherLiquids, cApplication.ApplicationFluid)
-                ElseIf cApplication.ApplicationName = "Other Liquid" Then
+                ElseIf cApplication.ApplicationFluidType = "Other Liquid" Then
                     Call SetupOtherLiquidProperties(OleDbConFluid, OleDbDaOtherLiquids, cApplication.ApplicationFluid)
-                ElseIf cApplication.ApplicationName = "Liquified Gas" Then
+                ElseIf cApplication.ApplicationFluidType = "Liquified Gas" Then
                     Call SetupLiquifiedGasProperties(OleDbConFluid, OleDbDaOtherLiquids, cApplication.ApplicationFluid)
                 End If
 

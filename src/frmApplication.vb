@@ -134,7 +134,7 @@ Partial Public Class frmApplication
         Me.dgvSizedMeters.ReadOnly = True
         Me.dgvSizedMeters.RowHeadersVisible = False
         Me.dgvSizedMeters.RowTemplate.DefaultCellStyle.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
-        Me.dgvSizedMeters.RowTemplate.Height = 16
+        Me.dgvSizedMeters.RowTemplate.Height = 22
         Me.dgvSizedMeters.RowTemplate.ReadOnly = True
         Me.dgvSizedMeters.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.dgvSizedMeters.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullColumnSelect

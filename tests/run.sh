@@ -9,7 +9,7 @@ packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //'
 cp "$packages"/xunit.runner.console/2.9.3/tools/net48/* "$out"/
 export MONO_IOMAP=all
 xml=$(mktemp)
-xvfb-run -a -s "-screen 0 1024x768x24" mono "$out"/xunit.console.exe "$out"/VortexSizer.Tests.dll \
+timeout 1800 xvfb-run -a -s "-screen 0 1024x768x24" mono "$out"/xunit.console.exe "$out"/VortexSizer.Tests.dll \
     -parallel none -noshadow -xml "$xml" "$@" || true
 python3 - "$xml" <<'PY'
 import sys, xml.etree.ElementTree as ET

@@ -1,6 +1,6 @@
 -- Meter data: in-line meter bores (inches), the features and choices of models 240 (in-line) and
 -- 241 (insertion) with their defaults, the accessories, and the flange material limits.
-CREATE TABLE InLine ([Index] INTEGER PRIMARY KEY AUTOINCREMENT, Name TEXT NOT NULL DEFAULT '' COLLATE NOCASE, InsideDia REAL NOT NULL DEFAULT 0);
+CREATE TABLE InLine ([Index] INTEGER PRIMARY KEY AUTOINCREMENT, Name TEXT NOT NULL DEFAULT '' COLLATE NOCASE, InsideDia DOUBLE NOT NULL DEFAULT 0);
 INSERT INTO InLine (Name, InsideDia) VALUES
 ('1/2 Inch', 0.546),
 ('3/4 Inch', 0.742),
@@ -112,7 +112,7 @@ INSERT INTO Accessories (ItemNumber, OrderCode, Description, Note) VALUES
 (6, 'CFG', 'Configuration software and cable', '');
 
 -- Lowest process temperature for each connection material and flange (ASME in deg F, DIN in deg C).
-CREATE TABLE FlangeTests_ASME ([Index] INTEGER PRIMARY KEY AUTOINCREMENT, Material TEXT NOT NULL DEFAULT '' COLLATE NOCASE, Flange TEXT NOT NULL DEFAULT '' COLLATE NOCASE, MinimumTemp REAL NOT NULL DEFAULT 0);
+CREATE TABLE FlangeTests_ASME ([Index] INTEGER PRIMARY KEY AUTOINCREMENT, Material TEXT NOT NULL DEFAULT '' COLLATE NOCASE, Flange TEXT NOT NULL DEFAULT '' COLLATE NOCASE, MinimumTemp DOUBLE NOT NULL DEFAULT 0);
 INSERT INTO FlangeTests_ASME (Material, Flange, MinimumTemp) VALUES
 ('C', 'W', -20),
 ('C', 'F', -20),
@@ -133,7 +133,7 @@ INSERT INTO FlangeTests_ASME (Material, Flange, MinimumTemp) VALUES
 ('S', 'PG', -325),
 ('S', 'PFR', -325);
 
-CREATE TABLE FlangeTests_DIN ([Index] INTEGER PRIMARY KEY AUTOINCREMENT, Material TEXT NOT NULL DEFAULT '' COLLATE NOCASE, Flange TEXT NOT NULL DEFAULT '' COLLATE NOCASE, MinimumTemp REAL NOT NULL DEFAULT 0);
+CREATE TABLE FlangeTests_DIN ([Index] INTEGER PRIMARY KEY AUTOINCREMENT, Material TEXT NOT NULL DEFAULT '' COLLATE NOCASE, Flange TEXT NOT NULL DEFAULT '' COLLATE NOCASE, MinimumTemp DOUBLE NOT NULL DEFAULT 0);
 INSERT INTO FlangeTests_DIN (Material, Flange, MinimumTemp) VALUES
 ('C', 'FD', -10),
 ('C', 'GD', -10),

@@ -61,6 +61,18 @@ Module TestSupport
     End Function
 
     ''' <summary>
+    ''' Closes the main window without the question about unsaved changes (and past the check
+    ''' of the box that has the focus).
+    ''' </summary>
+    Public Sub CloseMainWindow(ByVal frmMain As frmApplication)
+        bApplicationChangesMade = False
+        Using dlgDriver As New DialogDriver()
+            frmMain.Close()
+        End Using
+        frmMain.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Answers the dialogs opened while an action runs: each time a dialog opens, the next
     ''' handler gets it, and returns when it has closed it. The texts of the message boxes met on
     ''' the way are collected.
@@ -88,11 +100,17 @@ Module TestSupport
             For Each frmOpen As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
                 If frmOpen.Modal AndAlso frmSeen.Add(frmOpen) Then
                     If frmOpen.GetType().Name = "MessageBoxForm" Then Messages.Add(frmOpen.Text & ": " & MessageText(frmOpen))
-                    If Handlers.Count > 0 Then
-                        Handlers.Dequeue()(frmOpen)
-                    Else
+                    Try
+                        If Handlers.Count > 0 Then
+                            Handlers.Dequeue()(frmOpen)
+                        Else
+                            frmOpen.Close()
+                        End If
+                    Catch err As Exception
+                        ' A failing handler closes its dialog, so the test fails rather than hangs.
+                        Messages.Add("Handler failed: " & err.Message)
                         frmOpen.Close()
-                    End If
+                    End Try
                 End If
             Next
         End Sub
@@ -113,6 +131,16 @@ Module TestSupport
     ''' </summary>
     Public Function Answer(ByVal drAnswer As DialogResult) As Action(Of Form)
         Return Sub(frmDialog As Form) frmDialog.DialogResult = drAnswer
+    End Function
+
+    ''' <summary>
+    ''' An input box handler that types the text and presses OK.
+    ''' </summary>
+    Public Function TypeAndOK(ByVal sText As String) As Action(Of Form)
+        Return Sub(frmDialog As Form)
+                   AllControls(frmDialog).OfType(Of TextBox)().First().Text = sText
+                   frmDialog.AcceptButton.PerformClick()
+               End Sub
     End Function
 
     Public Function AllControls(ByVal ctlParent As Control) As List(Of Control)

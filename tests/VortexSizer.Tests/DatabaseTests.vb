@@ -1,0 +1,72 @@
+Public Class DatabaseTests
+
+    <Fact>
+    Public Sub StoredApplicationReadsBackThroughTheReaders()
+        Dim frmMain As New frmApplication
+        Using dlgDriver As New TestSupport.DialogDriver()
+            MainWindowTests.EnterAirApplication(frmMain)
+            cApplication.ApplicationName = frmMain.txtApplicationName.Text
+            modDatabaseAccess.UpdateApplicationTable(frmMain.OleDbConNewAppUpdate, frmMain.OleDbDaApplication)
+            modDatabaseAccess.UpdatePipeTable(frmMain.OleDbConNewAppUpdate, frmMain.OleDbDaAppPipes)
+            modDatabaseAccess.UpdateProcessParametersFlowRate(frmMain.OleDbConNewAppUpdate, frmMain.OleDbDaProcessParams)
+            modDatabaseAccess.UpdateProcessParametersTemperature(frmMain.OleDbConNewAppUpdate, frmMain.OleDbDaProcessParams)
+            modDatabaseAccess.UpdateProcessParametersPressure(frmMain.OleDbConNewAppUpdate, frmMain.OleDbDaProcessParams)
+            Assert.Empty(dlgDriver.Messages)
+        End Using
+        Dim sIndex As String = cApplication.ApplicationIndex
+
+        cApplication = New clsApplicationInfo
+        cApplication.GetApplicationInformation(frmMain.OleDbConNewAppUpdate, frmMain.OleDbDaApplication, 0)
+        cApplication.cPipeData.GetApplicationPipeInformation(frmMain.OleDbConNewApps, frmMain.OleDbDaNewApps, cApplication.ApplicationIndex)
+        cApplication.cProcessCondNom.GetApplicationProcessParameters(frmMain.OleDbConNewApps, frmMain.OleDbDaNewApps, cApplication.ApplicationIndex, 2)
+
+        Assert.Equal(sIndex, cApplication.ApplicationIndex)
+        Assert.Equal("Compressed air header", cApplication.ApplicationName)
+        Assert.Equal("Air", cApplication.ApplicationFluid)
+        Assert.Equal(" ", cCustomer.CompanyName)
+        Assert.Equal("ANSI Pipe", cApplication.cPipeData.ApplicationPipeType)
+        Assert.Equal("40", cApplication.cPipeData.ApplicationPipeSchedule)
+        Assert.Equal(2.067, cApplication.cPipeData.PipeInsideDiameter)
+        Assert.Equal(150.0, cApplication.cProcessCondNom.FlowRateValue)
+        Assert.Equal("min", cApplication.cProcessCondNom.FlowRateTime)
+        Assert.Equal("deg F", cApplication.cProcessCondNom.TemperatureUnit)
+        Assert.Equal(100.0, cApplication.cProcessCondNom.PressureValue)
+        Assert.Equal("G", cApplication.cProcessCondNom.PressureGuageAbsolute)
+        frmMain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub UnitTablesConvert()
+        TestSupport.StartUp()
+        Dim cCondition As New clsProcessCondition
+        cCondition.TemperatureValue = 212 : cCondition.TemperatureUnit = "deg F"
+        Assert.Equal(100.0, modConversion.ConvertTemperatureTo("deg C", cCondition), 6)
+
+        ' Gauge to absolute adds the barometric pressure of the defaults, 14.696 psi.
+        cCondition.PressureValue = 0 : cCondition.PressureUnit = "psi" : cCondition.PressureGuageAbsolute = "G"
+        Assert.Equal(101.325, modConversion.ConvertPressureTo("kPa-A", cCondition), 3)
+
+        cCondition.FlowRateValue = 1 : cCondition.FlowRateUnit = "ft^3" : cCondition.FlowRateTime = "sec"
+        Assert.Equal(448.83, modConversion.ConvertFlowRateTo("gal/min", cCondition, cApplication), 2)
+    End Sub
+
+    <Fact>
+    Public Sub MetersThatFitAFourInchPipe()
+        TestSupport.StartUp()
+        With cApplication.cPipeData
+            .ApplicationPipeType = "ANSI Pipe" : .ApplicationPipeSchedule = "40"
+            .PipeInsideDiameter = 4.026 : .ApplicationPipeUnits = "in"
+        End With
+        colSizedMeters = New Collection
+        Dim cMeters = TestSupport.Connection(MySettings.Default.metersConnectionString)
+        Dim cPipes = TestSupport.Connection(MySettings.Default.pipesConnectionString)
+        modCalculateInlineMeterSize.GetInlineMeter(cMeters, TestSupport.Adapter(cMeters))
+        modCalcInsertionMeterSize.GetInsertionMeter(cPipes, TestSupport.Adapter(cPipes))
+
+        Dim sSizes As New List(Of String)
+        For Each cMeter As clsSizedMeters In colSizedMeters
+            sSizes.Add(cMeter.MeterType & " " & If(cMeter.MeterType = "MODEL_M22", cMeter.cMeterM22.MeterSizeName, cMeter.cMeterM23.MeterSizeName))
+        Next
+        Assert.Equal(New String() {"MODEL_M22 3 Inch", "MODEL_M22 4 Inch", "MODEL_M22 6 Inch", "MODEL_M23 2", "MODEL_M23 3", "MODEL_M23 4"}, sSizes.ToArray())
+    End Sub
+End Class

@@ -1,0 +1,98 @@
+Public Class StoreAndLoadTests
+
+    Private Shared Function OpenFirstRow() As Action(Of Form)
+        Return Sub(frmDialog As Form)
+                   Dim frmOpen As frmDataBaseOpen = CType(frmDialog, frmDataBaseOpen)
+                   frmOpen.DataGrid1.CurrentRowIndex = 0
+                   frmOpen.btnOpen.PerformClick()
+               End Sub
+    End Function
+
+    Private Shared Function CountRows(ByVal sTable As String, ByVal sConnectionString As String) As Integer
+        Dim cConnection = TestSupport.Connection(sConnectionString)
+        Dim dsCount As New DataSet
+        modDatabaseAccess.GetAllDatabaseTableInfo(cConnection, TestSupport.Adapter(cConnection), dsCount, sTable)
+        Return dsCount.Tables(sTable).Rows.Count
+    End Function
+
+    Private Shared Sub StoreAirApplication(ByVal frmMain As frmApplication)
+        ' Storing a new application asks for its name, then whether to associate a customer.
+        Using dlgDriver As New TestSupport.DialogDriver(TestSupport.TypeAndOK("Compressed air header"), TestSupport.Answer(DialogResult.No))
+            MainWindowTests.EnterAirApplication(frmMain)
+            frmMain.btnSizeMeters.PerformClick()
+            frmMain.btnDatabaseStore.PerformClick()
+            Application.DoEvents()
+            Assert.Single(dlgDriver.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StoredApplicationLoadsBackIntoTheForm()
+        Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
+        StoreAirApplication(frmMain)
+        Assert.False(frmMain.btnDatabaseStore.Enabled)
+
+        Using dlgDriver As New TestSupport.DialogDriver(OpenFirstRow())
+            frmMain.mnuNew.PerformClick()
+            Assert.Equal("", frmMain.txtFlowRateMax.Text)
+            frmMain.btnDatabaseLoad.PerformClick()
+            Application.DoEvents()
+            Assert.Empty(dlgDriver.Messages)
+        End Using
+        Assert.Equal("Compressed air header", frmMain.txtApplicationName.Text)
+        Assert.Equal("Gas", frmMain.cboFluidType.Text)
+        Assert.Equal("Air", frmMain.cboFluid.Text)
+        Assert.Equal("2", frmMain.cboPipeOD.Text)
+        Assert.Equal("40", frmMain.cboPipeSchedule.Text)
+        Assert.Equal(300.0, CDbl(frmMain.txtFlowRateMax.Text))
+        Assert.Equal("min", frmMain.cboFlowRateTime.Text)
+        Assert.Equal(100.0, CDbl(frmMain.txtPressureNom.Text))
+        Assert.InRange(CDbl(frmMain.lblDensityMin.Text), 0.56, 0.6)
+        TestSupport.CloseMainWindow(frmMain)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingAnApplicationRemovesItsRowsFromEveryTable()
+        Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
+        StoreAirApplication(frmMain)
+        Dim sNewApps As String = MySettings.Default.newappsConnectionString
+        Assert.Equal(3, CountRows("ProcessParams", sNewApps))
+
+        Dim frmDelete As frmDataBaseOpen = Nothing
+        Using dlgDriver As New TestSupport.DialogDriver(Sub(frmDialog As Form)
+                                                           frmDelete = CType(frmDialog, frmDataBaseOpen)
+                                                           frmDelete.DataGrid1.CurrentRowIndex = 0
+                                                           frmDelete.btnOpen.PerformClick()
+                                                           frmDelete.btnCancel.PerformClick()
+                                                       End Sub)
+            frmMain.mnuDeleteApplication.PerformClick()
+        End Using
+        For Each sTable As String In New String() {"Application", "Pipe", "ProcessParams"}
+            Assert.Equal(0, CountRows(sTable, sNewApps))
+        Next
+        Assert.Equal(0, frmDelete.dsApplicationReview.Application.Rows.Count)
+        TestSupport.CloseMainWindow(frmMain)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingAUserGasTakesItOffTheFluidList()
+        Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
+        Using dlgDriver As New TestSupport.DialogDriver()
+            frmMain.cboFluidType.Text = "Other Gas"
+            Assert.Equal("", String.Join("|", dlgDriver.Messages))
+        End Using
+        Assert.Contains("Argon", frmMain.cboFluid.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+        Using dlgDriver As New TestSupport.DialogDriver(Sub(frmDialog As Form)
+                                                           Dim frmDelete As frmDataBaseOpen = CType(frmDialog, frmDataBaseOpen)
+                                                           Assert.Equal("Argon", frmDelete.dsOtherGas.OtherGas(0).Name)
+                                                           frmDelete.DataGrid1.CurrentRowIndex = 0
+                                                           frmDelete.btnOpen.PerformClick()
+                                                           frmDelete.btnCancel.PerformClick()
+                                                       End Sub, TestSupport.Answer(DialogResult.Cancel))
+            frmMain.mnuDeleteUserGas.PerformClick()
+        End Using
+        Assert.Equal(0, CountRows("othergas", MySettings.Default.fluidsConnectionString))
+        Assert.DoesNotContain("Argon", frmMain.cboFluid.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+        TestSupport.CloseMainWindow(frmMain)
+    End Sub
+End Class
