@@ -100,19 +100,24 @@ Module TestSupport
             For Each frmOpen As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
                 If frmOpen.Modal AndAlso frmSeen.Add(frmOpen) Then
                     If frmOpen.GetType().Name = "MessageBoxForm" Then Messages.Add(frmOpen.Text & ": " & MessageText(frmOpen))
-                    Try
-                        If Handlers.Count > 0 Then
-                            Handlers.Dequeue()(frmOpen)
-                        Else
-                            frmOpen.Close()
-                        End If
-                    Catch err As Exception
-                        ' A failing handler closes its dialog, so the test fails rather than hangs.
-                        Messages.Add("Handler failed: " & err.Message)
-                        frmOpen.Close()
-                    End Try
+                    ' Posted, so that the timer goes on ticking for the dialogs the handler opens.
+                    frmOpen.BeginInvoke(New Action(Of Form)(AddressOf Handle), frmOpen)
                 End If
             Next
+        End Sub
+
+        Private Sub Handle(ByVal frmOpen As Form)
+            Try
+                If Handlers.Count > 0 Then
+                    Handlers.Dequeue()(frmOpen)
+                Else
+                    frmOpen.Close()
+                End If
+            Catch err As Exception
+                ' A failing handler closes its dialog, so the test fails rather than hangs.
+                Messages.Add("Handler failed: " & err.Message)
+                frmOpen.Close()
+            End Try
         End Sub
 
         Private Function MessageText(ByVal frmMessage As Form) As String
