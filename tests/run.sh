@@ -8,6 +8,12 @@ out=tests/VortexSizer.Tests/bin/Debug/net48
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 cp "$packages"/xunit.runner.console/2.9.3/tools/net48/* "$out"/
 export MONO_IOMAP=all
+# The local mail server that receives the quote requests (System.Web.Mail sends to localhost:25).
+export VORTEX_MAILDIR=$(mktemp -d)
+/usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:25 -c aiosmtpd.handlers.Mailbox "$VORTEX_MAILDIR" &
+smtpd=$!
+trap 'kill $smtpd 2>/dev/null' EXIT
+sleep 1
 xml=$(mktemp)
 timeout 1800 xvfb-run -a -s "-screen 0 1024x768x24" mono "$out"/xunit.console.exe "$out"/VortexSizer.Tests.dll \
     -parallel none -noshadow -xml "$xml" "$@" || true
