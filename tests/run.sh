@@ -9,7 +9,7 @@ packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //'
 cp "$packages"/xunit.runner.console/2.9.3/tools/net48/* "$out"/
 export MONO_IOMAP=all
 # The local mail server that receives the quote requests (System.Web.Mail sends to localhost:25).
-export VORTEX_MAILDIR=$(mktemp -d)
+export VORTEX_MAILDIR=$(mktemp -d)/maildir
 /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:25 -c aiosmtpd.handlers.Mailbox "$VORTEX_MAILDIR" &
 smtpd=$!
 trap 'kill $smtpd 2>/dev/null' EXIT
