@@ -32,7 +32,7 @@ Public Class DatabaseTests
         Assert.Equal("deg F", cApplication.cProcessCondNom.TemperatureUnit)
         Assert.Equal(100.0, cApplication.cProcessCondNom.PressureValue)
         Assert.Equal("G", cApplication.cProcessCondNom.PressureGuageAbsolute)
-        frmMain.Dispose()
+        TestSupport.CloseMainWindow(frmMain)
     End Sub
 
     <Fact>

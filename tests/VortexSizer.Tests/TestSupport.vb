@@ -65,6 +65,8 @@ Module TestSupport
     ''' of the box that has the focus).
     ''' </summary>
     Public Sub CloseMainWindow(ByVal frmMain As frmApplication)
+        ' The splash timer would otherwise fire on the closed window from another thread.
+        frmMain.tmrSplash.Enabled = False
         bApplicationChangesMade = False
         Using dlgDriver As New DialogDriver()
             frmMain.Close()
