@@ -13,7 +13,11 @@ export VORTEX_MAILDIR=$(mktemp -d)/maildir
 /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:25 -c aiosmtpd.handlers.Mailbox "$VORTEX_MAILDIR" &
 smtpd=$!
 trap 'kill $smtpd 2>/dev/null' EXIT
+# The local print queue: CUPS with a PDF printer (cups-pdf writes each job to ~/PDF).
+pgrep -x cupsd >/dev/null || cupsd
 sleep 1
+lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
+lpadmin -d PDF
 xml=$(mktemp)
 timeout 1800 xvfb-run -a -s "-screen 0 1024x768x24" mono "$out"/xunit.console.exe "$out"/VortexSizer.Tests.dll \
     -parallel none -noshadow -xml "$xml" "$@" || true
