@@ -220,6 +220,7 @@ Partial Public Class frmApplication
         cboFluidType.Items.Add("Liquid")
         cboFluidType.Items.Add("Water")
         cboFluidType.Items.Add("Other Liquid")
+        cboFluidType.Items.Add("Liquified Gas")
 
         cboFluidType.Text = "Steam"
     End Sub

@@ -49,6 +49,14 @@ Public Class UserFluidTests
         End Using
         ' 1200 kg/m^3 is 74.914 lb/ft^3.
         Assert.Equal("74.914", frmMain.lblDensityMax.Text)
+        Using dlgDriver As New TestSupport.DialogDriver()
+            frmMain.cboFluidType.Text = "Liquified Gas"
+            frmMain.cboFluid.Text = "Propane"
+            frmMain.UpdateCalculatedData()
+            Assert.Empty(dlgDriver.Messages)
+        End Using
+        ' The stored 493 kg/m^3 is 30.777 lb/ft^3.
+        Assert.Equal("30.777", frmMain.lblDensityMax.Text)
         TestSupport.CloseMainWindow(frmMain)
     End Sub
 End Class
