@@ -14,10 +14,10 @@ export VORTEX_MAILDIR=$(mktemp -d)/maildir
 smtpd=$!
 trap 'kill $smtpd 2>/dev/null' EXIT
 # The local print queue: CUPS with a PDF printer (cups-pdf writes each job to ~/PDF).
-pgrep -x cupsd >/dev/null || cupsd
-sleep 1
-lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
-lpadmin -d PDF
+pgrep -x cupsd >/dev/null || cupsd || true
+for i in $(seq 20); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.5; done
+lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null || true
+lpadmin -d PDF || true
 xml=$(mktemp)
 timeout 1800 xvfb-run -a -s "-screen 0 1024x768x24" mono "$out"/xunit.console.exe "$out"/VortexSizer.Tests.dll \
     -parallel none -noshadow -xml "$xml" "$@" || true
