@@ -89,11 +89,7 @@ Public Class frmChangeUnits
         End Try
 
         ' The conversions read the program's copy of the unit tables.
-        Dim dsNewUnits As New DataSet
-        For Each sTable As String In New String() {"Density", "Viscosity", "Length", "TimeBase", "Temperature", "Pressure", "Flow", "mass"}
-            GetAllDatabaseTableInfo(OleDbConUnits, OleDbDaUnits, dsNewUnits, sTable)
-        Next
-        dsgDataSetUnits = dsNewUnits
+        LoadUnitTables(OleDbConUnits, OleDbDaUnits)
         cboTable_SelectedIndexChanged(sender, e)
     End Sub
 

@@ -21,12 +21,19 @@ Module modSetup
         End With
         dsDefaults.Dispose()
 
-        dsgDataSetUnits = New DataSet
-        For Each sTable As String In New String() {"Density", "Viscosity", "Length", "TimeBase", "Temperature", "Pressure", "Flow", "mass"}
-            GetAllDatabaseTableInfo(oledbConUnits, oledbDaUnits, dsgDataSetUnits, sTable)
-        Next
+        LoadUnitTables(oledbConUnits, oledbDaUnits)
 
         cApplication = New clsApplicationInfo
         cCustomer = New clsCustomer
+    End Sub
+    ''' <summary>
+    ''' Reads the unit tables into modGlobals.dsgDataSetUnits under the names the conversions use.
+    ''' </summary>
+    Public Sub LoadUnitTables(ByRef oledbConUnits As OleDb.OleDbConnection, ByRef oledbDaUnits As OleDb.OleDbDataAdapter)
+        Dim dsUnits As New DataSet
+        For Each sTable As String In New String() {"Density", "Viscosity", "Length", "TimeBase", "Temperature", "Pressure", "Flow", "mass"}
+            GetAllDatabaseTableInfo(oledbConUnits, oledbDaUnits, dsUnits, sTable)
+        Next
+        dsgDataSetUnits = dsUnits
     End Sub
 End Module

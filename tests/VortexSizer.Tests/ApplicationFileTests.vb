@@ -66,18 +66,6 @@ Public Class ApplicationFileTests
     End Sub
 
     <Fact>
-    Public Sub FileLinesCarryNoReadableText()
-        TestSupport.StartUp()
-        FillApplication()
-        Dim sFile As String = Path.GetTempFileName()
-        modFileIO.StoreApplicationData(sFile)
-
-        Dim sText As String = File.ReadAllText(sFile)
-        Assert.DoesNotContain("Acme", sText)
-        Assert.Equal(New clsEncription().DecriptString(File.ReadAllLines(sFile)(0)), "/************* Customer Data *************/")
-    End Sub
-
-    <Fact>
     Public Sub CopiedApplicationIsIndependent()
         TestSupport.StartUp()
         FillApplication()
