@@ -116,6 +116,8 @@ Public Class frmDataBaseOpen
     ''' </summary>
     Private Sub FillBoundTable()
         Dim dtBound As DataTable = CType(DataGrid1.DataSource, DataTable)
+        ' Unbound while it is filled, so the grid lets the user move off the first row.
+        DataGrid1.DataSource = Nothing
         Select Case dtBound.TableName
             Case "OtherGas"
                 GetSpecifiedTableData(OleDbConFluid, OleDbDaFluid, "othergas", "ORDER BY [Index]", "OtherGas", dtBound.DataSet)
@@ -124,8 +126,8 @@ Public Class frmDataBaseOpen
             Case Else
                 GetSpecifiedTableData(OleDbConNewApps, OleDbDaNewApps, dtBound.TableName, "ORDER BY [Index]", dtBound.TableName, dtBound.DataSet)
         End Select
-        ' Bound again, so the grid counts the rows just read.
-        DataGrid1.DataSource = Nothing
+        ' Bound again without the new-row line, so the grid counts the rows just read and draws an empty list.
+        dtBound.DefaultView.AllowNew = False
         DataGrid1.DataSource = dtBound
     End Sub
 

@@ -1,9 +1,9 @@
 Public Class StoreAndLoadTests
 
-    Private Shared Function OpenFirstRow() As Action(Of Form)
+    Friend Shared Function OpenRow(ByVal iRow As Integer) As Action(Of Form)
         Return Sub(frmDialog As Form)
                    Dim frmOpen As frmDataBaseOpen = CType(frmDialog, frmDataBaseOpen)
-                   frmOpen.DataGrid1.CurrentRowIndex = 0
+                   frmOpen.DataGrid1.CurrentRowIndex = iRow
                    frmOpen.btnOpen.PerformClick()
                End Sub
     End Function
@@ -15,10 +15,11 @@ Public Class StoreAndLoadTests
         Return dsCount.Tables(sTable).Rows.Count
     End Function
 
-    Private Shared Sub StoreAirApplication(ByVal frmMain As frmApplication)
+    Friend Shared Sub StoreAirApplication(ByVal frmMain As frmApplication, Optional ByVal sName As String = "Compressed air header", Optional ByVal sFluid As String = "Air")
         ' Storing a new application asks for its name, then whether to associate a customer.
-        Using dlgDriver As New TestSupport.DialogDriver(TestSupport.TypeAndOK("Compressed air header"), TestSupport.Answer(DialogResult.No))
+        Using dlgDriver As New TestSupport.DialogDriver(TestSupport.TypeAndOK(sName), TestSupport.Answer(DialogResult.No))
             MainWindowTests.EnterAirApplication(frmMain)
+            frmMain.cboFluid.Text = sFluid
             frmMain.btnSizeMeters.PerformClick()
             frmMain.btnDatabaseStore.PerformClick()
             Application.DoEvents()
@@ -32,7 +33,7 @@ Public Class StoreAndLoadTests
         StoreAirApplication(frmMain)
         Assert.False(frmMain.btnDatabaseStore.Enabled)
 
-        Using dlgDriver As New TestSupport.DialogDriver(OpenFirstRow())
+        Using dlgDriver As New TestSupport.DialogDriver(OpenRow(0))
             frmMain.mnuNew.PerformClick()
             Assert.Equal("", frmMain.txtFlowRateMax.Text)
             frmMain.btnDatabaseLoad.PerformClick()
@@ -48,6 +49,43 @@ Public Class StoreAndLoadTests
         Assert.Equal("min", frmMain.cboFlowRateTime.Text)
         Assert.Equal(100.0, CDbl(frmMain.txtPressureNom.Text))
         Assert.InRange(CDbl(frmMain.lblDensityMin.Text), 0.56, 0.6)
+        TestSupport.CloseMainWindow(frmMain)
+    End Sub
+
+    <Fact>
+    Public Sub TheApplicationChosenInTheListIsLoaded()
+        Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
+        StoreAirApplication(frmMain)
+        frmMain.mnuNew.PerformClick()
+        StoreAirApplication(frmMain, "Nitrogen blanket", "Nitrogen")
+        Using dlgDriver As New TestSupport.DialogDriver(OpenRow(1))
+            frmMain.mnuNew.PerformClick()
+            frmMain.btnDatabaseLoad.PerformClick()
+            Application.DoEvents()
+            Assert.Empty(dlgDriver.Messages)
+        End Using
+        Assert.Equal("Nitrogen blanket", frmMain.txtApplicationName.Text)
+        Assert.Equal("Nitrogen", frmMain.cboFluid.Text)
+        TestSupport.CloseMainWindow(frmMain)
+    End Sub
+
+    <Fact>
+    Public Sub DatabaseLoadOnNewDatabasesShowsAnEmptyList()
+        Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
+        Dim iRows As Integer = -1
+        Using dlgDriver As New TestSupport.DialogDriver(Sub(frmDialog As Form)
+                                                           Dim frmOpen As frmDataBaseOpen = CType(frmDialog, frmDataBaseOpen)
+                                                           frmOpen.Refresh()
+                                                           iRows = frmOpen.dsAppOpenOnly.Application.Rows.Count
+                                                           frmOpen.btnOpen.PerformClick()
+                                                           frmOpen.btnCancel.PerformClick()
+                                                       End Sub)
+            frmMain.btnDatabaseLoad.PerformClick()
+            Application.DoEvents()
+            Assert.Empty(dlgDriver.Messages)
+        End Using
+        Assert.Equal(0, iRows)
+        Assert.Equal("", frmMain.txtApplicationName.Text)
         TestSupport.CloseMainWindow(frmMain)
     End Sub
 
