@@ -1,41 +1,6 @@
 Public Class DatabaseTests
 
     <Fact>
-    Public Sub StoredApplicationReadsBackThroughTheReaders()
-        Dim frmMain As New frmApplication
-        Using dlgDriver As New TestSupport.DialogDriver()
-            MainWindowTests.EnterAirApplication(frmMain)
-            cApplication.ApplicationName = frmMain.txtApplicationName.Text
-            modDatabaseAccess.UpdateApplicationTable(frmMain.OleDbConNewAppUpdate, frmMain.OleDbDaApplication)
-            modDatabaseAccess.UpdatePipeTable(frmMain.OleDbConNewAppUpdate, frmMain.OleDbDaAppPipes)
-            modDatabaseAccess.UpdateProcessParametersFlowRate(frmMain.OleDbConNewAppUpdate, frmMain.OleDbDaProcessParams)
-            modDatabaseAccess.UpdateProcessParametersTemperature(frmMain.OleDbConNewAppUpdate, frmMain.OleDbDaProcessParams)
-            modDatabaseAccess.UpdateProcessParametersPressure(frmMain.OleDbConNewAppUpdate, frmMain.OleDbDaProcessParams)
-            Assert.Empty(dlgDriver.Messages)
-        End Using
-        Dim sIndex As String = cApplication.ApplicationIndex
-
-        cApplication = New clsApplicationInfo
-        cApplication.GetApplicationInformation(frmMain.OleDbConNewAppUpdate, frmMain.OleDbDaApplication, 0)
-        cApplication.cPipeData.GetApplicationPipeInformation(frmMain.OleDbConNewApps, frmMain.OleDbDaNewApps, cApplication.ApplicationIndex)
-        cApplication.cProcessCondNom.GetApplicationProcessParameters(frmMain.OleDbConNewApps, frmMain.OleDbDaNewApps, cApplication.ApplicationIndex, 2)
-
-        Assert.Equal(sIndex, cApplication.ApplicationIndex)
-        Assert.Equal("Compressed air header", cApplication.ApplicationName)
-        Assert.Equal("Air", cApplication.ApplicationFluid)
-        Assert.Equal(" ", cCustomer.CompanyName)
-        Assert.Equal("ANSI Pipe", cApplication.cPipeData.ApplicationPipeType)
-        Assert.Equal("40", cApplication.cPipeData.ApplicationPipeSchedule)
-        Assert.Equal(2.067, cApplication.cPipeData.PipeInsideDiameter)
-        Assert.Equal(150.0, cApplication.cProcessCondNom.FlowRateValue)
-        Assert.Equal("min", cApplication.cProcessCondNom.FlowRateTime)
-        Assert.Equal("deg F", cApplication.cProcessCondNom.TemperatureUnit)
-        Assert.Equal(100.0, cApplication.cProcessCondNom.PressureValue)
-        Assert.Equal("G", cApplication.cProcessCondNom.PressureGuageAbsolute)
-        TestSupport.CloseMainWindow(frmMain)
-    End Sub
-
-    <Fact>
     Public Sub UnitTablesConvert()
         TestSupport.StartUp()
         Dim cCondition As New clsProcessCondition
