@@ -57,7 +57,7 @@ Partial Public Class frmApplication
                         ' because it fills an input box.
                         lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         ' ConvertVelocityTo gets only cPipeData, which FluidCalculation_Velocity
                         ' has just updated for this row. The velocity must be shown here, before
                         ' the next row's velocity call replaces it. The unit key joins the length
@@ -91,7 +91,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         ' The derived nominal temperature replaces the typed value in the same way
@@ -117,7 +117,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text.ToString, cApplication.cProcessCondMax)
@@ -147,7 +147,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         ' The pressure key joins the pressure unit and the absolute/gauge choice
@@ -175,7 +175,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         ' The nominal pressure box is overwritten with the derived value, in the
@@ -201,7 +201,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         ' The maximum pressure box is overwritten with the derived value as well.
@@ -267,7 +267,7 @@ Partial Public Class frmApplication
                         ' are user inputs. Only the density, viscosity and velocity labels change.
                         lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Else
@@ -308,7 +308,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Else
@@ -347,7 +347,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Else
@@ -387,7 +387,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -402,7 +402,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -417,7 +417,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -432,7 +432,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -447,7 +447,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -462,7 +462,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -489,7 +489,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -502,7 +502,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -519,7 +519,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -532,7 +532,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -545,7 +545,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -558,7 +558,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -584,7 +584,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -597,7 +597,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -614,7 +614,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -627,7 +627,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -639,7 +639,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -652,7 +652,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
                 End Select

@@ -209,7 +209,11 @@ Partial Public Class frmOptions
     End Sub
 
     Private Sub btnApply_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnApply.Click
-        If bHasChanges Then ChangeDefaultValues()
+        If bHasChanges Then
+            ChangeDefaultValues()
+            ' Saved, so the main window refreshes its unit labels even after Cancel.
+            btnOK.DialogResult = Windows.Forms.DialogResult.OK
+        End If
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
