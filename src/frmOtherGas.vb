@@ -1,8 +1,9 @@
 Imports System.Data
 Imports System.Data.OleDb
 ''' <summary>
-''' Adds a gas the user defines to fluids.mdb's othergas table: its name, viscosity in cP,
-''' compressibility z and specific gravity to air, which modCalcIdealGas reads.
+''' Adds a gas the user defines to fluids.mdb's othergas table, or edits one stored under the
+''' same name: its name, viscosity in cP, compressibility z and specific gravity to air, which
+''' modCalcIdealGas reads.
 ''' </summary>
 Public Class frmOtherGas
     Inherits System.Windows.Forms.Form
@@ -21,6 +22,7 @@ Public Class frmOtherGas
     Friend WithEvents OleDbDaOtherGas As System.Data.OleDb.OleDbDataAdapter
     Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
     Friend WithEvents OleDbInsertCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand1 As System.Data.OleDb.OleDbCommand
 
     Public Sub New()
         MyBase.New()
@@ -42,6 +44,7 @@ Public Class frmOtherGas
         Me.OleDbDaOtherGas = New System.Data.OleDb.OleDbDataAdapter()
         Me.OleDbSelectCommand1 = New System.Data.OleDb.OleDbCommand()
         Me.OleDbInsertCommand1 = New System.Data.OleDb.OleDbCommand()
+        Me.OleDbUpdateCommand1 = New System.Data.OleDb.OleDbCommand()
         Me.SuspendLayout()
         '
         'lblName
@@ -125,6 +128,7 @@ Public Class frmOtherGas
         '
         Me.OleDbDaOtherGas.InsertCommand = Me.OleDbInsertCommand1
         Me.OleDbDaOtherGas.SelectCommand = Me.OleDbSelectCommand1
+        Me.OleDbDaOtherGas.UpdateCommand = Me.OleDbUpdateCommand1
         '
         'OleDbSelectCommand1
         '
@@ -136,6 +140,12 @@ Public Class frmOtherGas
         Me.OleDbInsertCommand1.CommandText = "INSERT INTO othergas(AppIndex, Name, Viscosity, ViscosityUnit, Z, Gs) VALUES (?, ?, ?, ?, ?, ?)"
         Me.OleDbInsertCommand1.Connection = Me.OleDbConFluid
         Me.OleDbInsertCommand1.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("AppIndex", System.Data.OleDb.OleDbType.[Integer], 0, "AppIndex"), New System.Data.OleDb.OleDbParameter("Name", System.Data.OleDb.OleDbType.VarWChar, 50, "Name"), New System.Data.OleDb.OleDbParameter("Viscosity", System.Data.OleDb.OleDbType.[Double], 0, "Viscosity"), New System.Data.OleDb.OleDbParameter("ViscosityUnit", System.Data.OleDb.OleDbType.VarWChar, 50, "ViscosityUnit"), New System.Data.OleDb.OleDbParameter("Z", System.Data.OleDb.OleDbType.[Double], 0, "Z"), New System.Data.OleDb.OleDbParameter("Gs", System.Data.OleDb.OleDbType.[Double], 0, "Gs")})
+        '
+        'OleDbUpdateCommand1
+        '
+        Me.OleDbUpdateCommand1.CommandText = "UPDATE othergas SET Name = ?, Viscosity = ?, ViscosityUnit = ?, Z = ?, Gs = ? WHERE [Index] = ?"
+        Me.OleDbUpdateCommand1.Connection = Me.OleDbConFluid
+        Me.OleDbUpdateCommand1.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("Name", System.Data.OleDb.OleDbType.VarWChar, 50, "Name"), New System.Data.OleDb.OleDbParameter("Viscosity", System.Data.OleDb.OleDbType.[Double], 0, "Viscosity"), New System.Data.OleDb.OleDbParameter("ViscosityUnit", System.Data.OleDb.OleDbType.VarWChar, 50, "ViscosityUnit"), New System.Data.OleDb.OleDbParameter("Z", System.Data.OleDb.OleDbType.[Double], 0, "Z"), New System.Data.OleDb.OleDbParameter("Gs", System.Data.OleDb.OleDbType.[Double], 0, "Gs"), New System.Data.OleDb.OleDbParameter("Index", System.Data.OleDb.OleDbType.[Integer], 0, "Index")})
         '
         'frmOtherGas
         '
@@ -163,8 +173,31 @@ Public Class frmOtherGas
     End Sub
 
     ''' <summary>
-    ''' Saves the gas, then reports OK and closes. A missing name, a value that is not a number,
-    ''' a compressibility of zero or a name already listed is refused and the dialog stays open.
+    ''' Reads othergas into dsDataSet and returns the rows stored under the name in txtName.
+    ''' </summary>
+    Private Function FindStoredGas(ByVal dsDataSet As DataSet) As DataRow()
+        OleDbDaOtherGas.Fill(dsDataSet)
+        Return dsDataSet.Tables(0).Select("Name = '" & Replace(Trim(txtName.Text), "'", "''") & "'")
+    End Function
+
+    ''' <summary>
+    ''' A name already stored shows that gas's stored values, for OK to change.
+    ''' </summary>
+    Private Sub txtName_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtName.Leave
+        Dim dsDataSet As New DataSet
+        Dim drStored() As DataRow = FindStoredGas(dsDataSet)
+        If drStored.Length > 0 Then
+            txtViscosity.Text = drStored(0).Item("Viscosity").ToString
+            txtCompressibility.Text = drStored(0).Item("Z").ToString
+            txtSpecificGravity.Text = drStored(0).Item("Gs").ToString
+        End If
+        dsDataSet.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Saves the gas, as a new row or over the one stored under its name, then reports OK and
+    ''' closes. A missing name, a value that is not a number or a compressibility of zero is
+    ''' refused and the dialog stays open.
     ''' </summary>
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Dim dsDataSet As New DataSet
@@ -182,20 +215,20 @@ Public Class frmOtherGas
             Exit Sub
         End If
 
-        OleDbDaOtherGas.Fill(dsDataSet)
-        If dsDataSet.Tables(0).Select("Name = '" & Replace(Trim(txtName.Text), "'", "''") & "'").Length > 0 Then
-            MsgBox("A gas named " & Trim(txtName.Text) & " already exists.", MsgBoxStyle.Critical, "Other Gas")
-            Exit Sub
+        Dim drStored() As DataRow = FindStoredGas(dsDataSet)
+        Dim drTempRow As DataRow
+        If drStored.Length > 0 Then
+            drTempRow = drStored(0)
+        Else
+            drTempRow = dsDataSet.Tables(0).NewRow
+            drTempRow.Item("AppIndex") = 0
         End If
-
-        Dim drTempRow As DataRow = dsDataSet.Tables(0).NewRow
-        drTempRow.Item("AppIndex") = 0
         drTempRow.Item("Name") = Trim(txtName.Text)
         drTempRow.Item("Viscosity") = CDbl(txtViscosity.Text)
         drTempRow.Item("ViscosityUnit") = "cP"
         drTempRow.Item("Z") = CDbl(txtCompressibility.Text)
         drTempRow.Item("Gs") = CDbl(txtSpecificGravity.Text)
-        dsDataSet.Tables(0).Rows.Add(drTempRow)
+        If drStored.Length = 0 Then dsDataSet.Tables(0).Rows.Add(drTempRow)
         OleDbDaOtherGas.Update(dsDataSet)
         dsDataSet.Dispose()
 

@@ -2,8 +2,8 @@ Imports System.Data
 Imports System.Data.OleDb
 ''' <summary>
 ''' Adds a liquid the user defines to a fluids.mdb table (otherLiquid here, liquifiedgas in
-''' frmLiquifiedGas): its name, density and viscosity with their units from the unit tables,
-''' which modConversion converts from.
+''' frmLiquifiedGas), or edits one stored under the same name: its name, density and viscosity
+''' with their units from the unit tables, which modConversion converts from.
 ''' </summary>
 Public Class frmOtherLiquid
     Inherits System.Windows.Forms.Form
@@ -25,6 +25,7 @@ Public Class frmOtherLiquid
     Friend WithEvents OleDbDaFluid As System.Data.OleDb.OleDbDataAdapter
     Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
     Friend WithEvents OleDbInsertCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand1 As System.Data.OleDb.OleDbCommand
 
     Public Sub New()
         MyBase.New()
@@ -48,6 +49,7 @@ Public Class frmOtherLiquid
         Me.OleDbDaFluid = New System.Data.OleDb.OleDbDataAdapter()
         Me.OleDbSelectCommand1 = New System.Data.OleDb.OleDbCommand()
         Me.OleDbInsertCommand1 = New System.Data.OleDb.OleDbCommand()
+        Me.OleDbUpdateCommand1 = New System.Data.OleDb.OleDbCommand()
         Me.SuspendLayout()
         '
         'lblName
@@ -133,9 +135,12 @@ Public Class frmOtherLiquid
         '
         Me.OleDbDaFluid.InsertCommand = Me.OleDbInsertCommand1
         Me.OleDbDaFluid.SelectCommand = Me.OleDbSelectCommand1
+        Me.OleDbDaFluid.UpdateCommand = Me.OleDbUpdateCommand1
         Me.OleDbSelectCommand1.Connection = Me.OleDbConFluid
         Me.OleDbInsertCommand1.Connection = Me.OleDbConFluid
         Me.OleDbInsertCommand1.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("AppIndex", System.Data.OleDb.OleDbType.[Integer], 0, "AppIndex"), New System.Data.OleDb.OleDbParameter("Name", System.Data.OleDb.OleDbType.VarWChar, 50, "Name"), New System.Data.OleDb.OleDbParameter("Density", System.Data.OleDb.OleDbType.[Double], 0, "Density"), New System.Data.OleDb.OleDbParameter("DensityUnit", System.Data.OleDb.OleDbType.VarWChar, 50, "DensityUnit"), New System.Data.OleDb.OleDbParameter("Viscosity", System.Data.OleDb.OleDbType.[Double], 0, "Viscosity"), New System.Data.OleDb.OleDbParameter("ViscosityUnit", System.Data.OleDb.OleDbType.VarWChar, 50, "ViscosityUnit")})
+        Me.OleDbUpdateCommand1.Connection = Me.OleDbConFluid
+        Me.OleDbUpdateCommand1.Parameters.AddRange(New System.Data.OleDb.OleDbParameter() {New System.Data.OleDb.OleDbParameter("Name", System.Data.OleDb.OleDbType.VarWChar, 50, "Name"), New System.Data.OleDb.OleDbParameter("Density", System.Data.OleDb.OleDbType.[Double], 0, "Density"), New System.Data.OleDb.OleDbParameter("DensityUnit", System.Data.OleDb.OleDbType.VarWChar, 50, "DensityUnit"), New System.Data.OleDb.OleDbParameter("Viscosity", System.Data.OleDb.OleDbType.[Double], 0, "Viscosity"), New System.Data.OleDb.OleDbParameter("ViscosityUnit", System.Data.OleDb.OleDbType.VarWChar, 50, "ViscosityUnit"), New System.Data.OleDb.OleDbParameter("Index", System.Data.OleDb.OleDbType.[Integer], 0, "Index")})
         '
         'frmOtherLiquid
         '
@@ -175,8 +180,33 @@ Public Class frmOtherLiquid
     End Sub
 
     ''' <summary>
-    ''' Saves the liquid, then reports OK and closes. A missing name, a value that is not a
-    ''' number or a name already listed is refused and the dialog stays open.
+    ''' Reads the dialog's table into dsDataSet and returns the rows stored under the name in txtName.
+    ''' </summary>
+    Private Function FindStoredFluid(ByVal dsDataSet As DataSet) As DataRow()
+        OleDbSelectCommand1.CommandText = "SELECT [Index], AppIndex, Name, Density, DensityUnit, Viscosity, ViscosityUnit FROM " & sFluidTable
+        OleDbDaFluid.Fill(dsDataSet)
+        Return dsDataSet.Tables(0).Select("Name = '" & Replace(Trim(txtName.Text), "'", "''") & "'")
+    End Function
+
+    ''' <summary>
+    ''' A name already stored shows that fluid's stored values, for OK to change.
+    ''' </summary>
+    Private Sub txtName_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtName.Leave
+        Dim dsDataSet As New DataSet
+        Dim drStored() As DataRow = FindStoredFluid(dsDataSet)
+        If drStored.Length > 0 Then
+            txtDensity.Text = drStored(0).Item("Density").ToString
+            cboDensityUnit.Text = drStored(0).Item("DensityUnit").ToString
+            txtViscosity.Text = drStored(0).Item("Viscosity").ToString
+            cboViscosityUnit.Text = drStored(0).Item("ViscosityUnit").ToString
+        End If
+        dsDataSet.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Saves the liquid, as a new row or over the one stored under its name, then reports OK
+    ''' and closes. A missing name or a value that is not a number is refused and the dialog
+    ''' stays open.
     ''' </summary>
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Dim dsDataSet As New DataSet
@@ -190,22 +220,22 @@ Public Class frmOtherLiquid
             Exit Sub
         End If
 
-        OleDbSelectCommand1.CommandText = "SELECT [Index], AppIndex, Name, Density, DensityUnit, Viscosity, ViscosityUnit FROM " & sFluidTable
         OleDbInsertCommand1.CommandText = "INSERT INTO " & sFluidTable & "(AppIndex, Name, Density, DensityUnit, Viscosity, ViscosityUnit) VALUES (?, ?, ?, ?, ?, ?)"
-        OleDbDaFluid.Fill(dsDataSet)
-        If dsDataSet.Tables(0).Select("Name = '" & Replace(Trim(txtName.Text), "'", "''") & "'").Length > 0 Then
-            MsgBox("A fluid named " & Trim(txtName.Text) & " already exists.", MsgBoxStyle.Critical, Me.Text)
-            Exit Sub
+        OleDbUpdateCommand1.CommandText = "UPDATE " & sFluidTable & " SET Name = ?, Density = ?, DensityUnit = ?, Viscosity = ?, ViscosityUnit = ? WHERE [Index] = ?"
+        Dim drStored() As DataRow = FindStoredFluid(dsDataSet)
+        Dim drTempRow As DataRow
+        If drStored.Length > 0 Then
+            drTempRow = drStored(0)
+        Else
+            drTempRow = dsDataSet.Tables(0).NewRow
+            drTempRow.Item("AppIndex") = 0
         End If
-
-        Dim drTempRow As DataRow = dsDataSet.Tables(0).NewRow
-        drTempRow.Item("AppIndex") = 0
         drTempRow.Item("Name") = Trim(txtName.Text)
         drTempRow.Item("Density") = CDbl(txtDensity.Text)
         drTempRow.Item("DensityUnit") = cboDensityUnit.Text
         drTempRow.Item("Viscosity") = CDbl(txtViscosity.Text)
         drTempRow.Item("ViscosityUnit") = cboViscosityUnit.Text
-        dsDataSet.Tables(0).Rows.Add(drTempRow)
+        If drStored.Length = 0 Then dsDataSet.Tables(0).Rows.Add(drTempRow)
         OleDbDaFluid.Update(dsDataSet)
         dsDataSet.Dispose()
 

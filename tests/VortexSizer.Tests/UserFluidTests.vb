@@ -59,4 +59,69 @@ Public Class UserFluidTests
         Assert.Equal("30.777", frmMain.lblDensityMax.Text)
         TestSupport.CloseMainWindow(frmMain)
     End Sub
+
+    <Fact>
+    Public Sub StoredGasIsEditedAndTheDensityFollows()
+        Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
+        Dim sShown As String = ""
+        Using dlgDriver As New TestSupport.DialogDriver()
+            MainWindowTests.EnterAirApplication(frmMain)
+            frmMain.cboFluidType.Text = "Other Gas"
+            frmMain.cboFluid.Text = "Argon"
+            frmMain.UpdateCalculatedData()
+        End Using
+        Dim dDensityBefore As Double = CDbl(frmMain.lblDensityMin.Text)
+        Using dlgDriver As New TestSupport.DialogDriver(Sub(frmDialog As Form)
+                                                           Dim frmGas As frmOtherGas = CType(frmDialog, frmOtherGas)
+                                                           frmGas.txtName.Text = "Argon"
+                                                           GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frmGas.txtName, New Object() {EventArgs.Empty})
+                                                           sShown = frmGas.txtViscosity.Text & " " & frmGas.txtSpecificGravity.Text
+                                                           frmGas.txtViscosity.Text = "0.03"
+                                                           frmGas.txtSpecificGravity.Text = "2.76"
+                                                           frmGas.btnOK.PerformClick()
+                                                       End Sub)
+            frmMain.btnAddEditFluid.PerformClick()
+            frmMain.UpdateCalculatedData()
+            Assert.Empty(dlgDriver.Messages)
+        End Using
+        Assert.Equal("0.0223 1.38", sShown)
+        Dim cConnection = TestSupport.Connection(MySettings.Default.fluidsConnectionString)
+        Dim dsGases As New DataSet
+        modDatabaseAccess.GetAllDatabaseTableInfo(cConnection, TestSupport.Adapter(cConnection), dsGases, "othergas")
+        Assert.Equal(1, dsGases.Tables("othergas").Rows.Count)
+        Assert.Equal(0.03, CDbl(dsGases.Tables("othergas").Rows(0).Item("Viscosity")))
+        Assert.Equal("Argon", frmMain.cboFluid.Text)
+        ' Twice the specific gravity, twice the density.
+        Assert.Equal(2 * dDensityBefore, CDbl(frmMain.lblDensityMin.Text), 2)
+        TestSupport.CloseMainWindow(frmMain)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingAGasWithOtherLiquidChosenKeepsTheLiquidList()
+        Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
+        Using dlgDriver As New TestSupport.DialogDriver(Sub(frmDialog As Form)
+                                                           Dim frmGas As frmOtherGas = CType(frmDialog, frmOtherGas)
+                                                           frmGas.txtName.Text = "Biogas"
+                                                           frmGas.txtViscosity.Text = "0.012"
+                                                           frmGas.txtCompressibility.Text = "0.99"
+                                                           frmGas.txtSpecificGravity.Text = "0.9"
+                                                           frmGas.btnOK.PerformClick()
+                                                       End Sub,
+                                                        Sub(frmDialog As Form)
+                                                            Dim frmDelete As frmDataBaseOpen = CType(frmDialog, frmDataBaseOpen)
+                                                            frmDelete.DataGrid1.CurrentRowIndex = 0
+                                                            frmDelete.btnOpen.PerformClick()
+                                                            frmDelete.btnCancel.PerformClick()
+                                                        End Sub)
+            frmMain.mnuAddOtherGas.PerformClick()
+            frmMain.cboFluidType.Text = "Other Liquid"
+            frmMain.mnuDeleteUserGas.PerformClick()
+            Application.DoEvents()
+            Assert.Empty(dlgDriver.Messages)
+        End Using
+        Assert.Equal("Other Liquid", frmMain.cboFluidType.Text)
+        Assert.Equal("Ethylene Glycol", frmMain.cboFluid.Text)
+        Assert.Equal(New Object() {"Ethylene Glycol"}, frmMain.cboFluid.Items.Cast(Of Object).ToArray())
+        TestSupport.CloseMainWindow(frmMain)
+    End Sub
 End Class
