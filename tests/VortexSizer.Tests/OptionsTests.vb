@@ -43,26 +43,59 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
-    Public Sub UnitAddedInChangeUnitsConvertsAndSplittingUnitsAreRefused()
-        TestSupport.StartUp()
+    Public Sub ViscosityUnitAppliedThenCancelledIsShownConverted()
+        Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
+        Using dlgDriver As New TestSupport.DialogDriver(Sub(frmDialog As Form)
+                                                           Dim frmOpt As frmOptions = CType(frmDialog, frmOptions)
+                                                           frmOpt.cboViscosity.Text = "P"
+                                                           frmOpt.btnApply.PerformClick()
+                                                           frmOpt.btnCancel.PerformClick()
+                                                       End Sub)
+            MainWindowTests.EnterAirApplication(frmMain)
+            frmMain.cboFluidType.Text = "Other Liquid"
+            frmMain.cboFluid.Text = "Ethylene Glycol"
+            frmMain.UpdateCalculatedData()
+            Assert.Equal("16.100", frmMain.lblViscosityMin.Text)
+            frmMain.mnuOptions.PerformClick()
+            Assert.Empty(dlgDriver.Messages)
+        End Using
+        Assert.Equal("P", frmMain.lblViscosityUnits.Text)
+        Assert.Equal("0.161", frmMain.lblViscosityMin.Text)
+        TestSupport.CloseMainWindow(frmMain)
+    End Sub
+
+    <Fact>
+    Public Sub UnitAddedInChangeUnitsIsOfferedAtOnceAndBadUnitsAreRefused()
         Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
         Using dlgDriver As New TestSupport.DialogDriver(Sub(frmDialog As Form)
                                                            Dim frmUnits As frmChangeUnits = CType(frmDialog, frmChangeUnits)
-                                                           frmUnits.cboTable.Text = "length"
-                                                           frmUnits.dtUnits.Rows.Add(Nothing, "ft/s", 1, 0, 7)
+                                                           frmUnits.cboTable.Text = "pressure"
+                                                           frmUnits.btnAdd.PerformClick()
+                                                           frmUnits.dgvUnits.CurrentRow.Cells("abbrv").Value = "psi-x"
                                                            frmUnits.btnSave.PerformClick()
-                                                           frmUnits.dtUnits.Rows(frmUnits.dtUnits.Rows.Count - 1).Item("abbrv") = "yd"
-                                                           frmUnits.dtUnits.Rows(frmUnits.dtUnits.Rows.Count - 1).Item("factor") = 0
+                                                           frmUnits.cboTable.Text = "temperature"
+                                                           frmUnits.btnAdd.PerformClick()
+                                                           frmUnits.dgvUnits.CurrentRow.Cells("abbrv").Value = "deg Re"
+                                                           frmUnits.dgvUnits.CurrentRow.Cells("factor").Value = 0
                                                            frmUnits.btnSave.PerformClick()
-                                                           frmUnits.dtUnits.Rows(frmUnits.dtUnits.Rows.Count - 1).Item("factor") = 0.9144
+                                                           frmUnits.dgvUnits.CurrentRow.Cells("factor").Value = 1.25
+                                                           frmUnits.dgvUnits.CurrentRow.Cells("offset").Value = 218.52
                                                            frmUnits.btnSave.PerformClick()
                                                            frmUnits.btnClose.PerformClick()
                                                        End Sub)
+            MainWindowTests.EnterAirApplication(frmMain)
+            frmMain.txtTemperatureMin.Text = "122"
+            frmMain.UpdateCalculatedData()
+            Dim sDensity122F As String = frmMain.lblDensityMin.Text
             frmMain.mnuChangeUnits.PerformClick()
             Assert.Equal(2, dlgDriver.Messages.Count)
+            Assert.Contains("deg Re", frmMain.cboTemperatureUnits.Items.Cast(Of String))
+            Assert.Equal("deg F", frmMain.cboTemperatureUnits.Text)
+            frmMain.cboTemperatureUnits.Text = "deg Re"
+            frmMain.txtTemperatureMin.Text = "40"
+            frmMain.UpdateCalculatedData()
+            Assert.Equal(sDensity122F, frmMain.lblDensityMin.Text)
         End Using
-        Dim cPipe As New clsPipeData With {.PipeInsideDiameter = 1, .ApplicationPipeUnits = "yd"}
-        Assert.Equal(36.0, modConversion.ConvertPipeID_To("in", cPipe), 6)
         TestSupport.CloseMainWindow(frmMain)
     End Sub
 End Class
