@@ -464,9 +464,9 @@ Public Class frmCustomer
     ''' <summary>
     ''' The Index values of the customers, in Index order.
     ''' </summary>
-    Private Function CustomerIndexes() As List(Of String)
+    Private Function CustomerIndexes() As ArrayList
         Dim dsCustomers As New DataSet
-        Dim lstIndexes As New List(Of String)
+        Dim lstIndexes As New ArrayList
         GetSpecifiedTableData(OleDbConNewApps, OleDbDaNewApps, "Customer", "ORDER BY [Index]", "Customer", dsCustomers)
         For Each drCustomer As DataRow In dsCustomers.Tables("Customer").Rows
             lstIndexes.Add(drCustomer.Item("Index").ToString)
@@ -568,7 +568,8 @@ Public Class frmCustomer
         Try
             If cShown.CustomerIndex = "" Or FindPosition(cShown.CustomerIndex) < 0 Then
                 ExecuteCommand("INSERT INTO Customer (CompanyName, IndustryCode) VALUES (?, ?)", cShown.CompanyName, cShown.Industry)
-                cShown.CustomerIndex = CustomerIndexes().Last()
+                Dim lstIndexes As ArrayList = CustomerIndexes()
+                cShown.CustomerIndex = CStr(lstIndexes(lstIndexes.Count - 1))
                 ExecuteCommand("INSERT INTO Address ([Index]) VALUES (?)", CInt(cShown.CustomerIndex))
             Else
                 ExecuteCommand("UPDATE Customer SET CompanyName = ?, IndustryCode = ? WHERE [Index] = ?", cShown.CompanyName, cShown.Industry, CInt(cShown.CustomerIndex))
@@ -585,14 +586,15 @@ Public Class frmCustomer
     End Sub
 
     ''' <summary>
-    ''' Deletes the customer shown with its address; the one the application holds is dropped
-    ''' from it too.
+    ''' Deletes the customer shown with its address; the applications stored with it, and the
+    ''' one the application holds, are left without a customer.
     ''' </summary>
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         If cShown.CustomerIndex = "" Then Exit Sub
         If MsgBox("Delete " & cShown.CompanyName & "?", MsgBoxStyle.YesNo, "Delete Customer") <> MsgBoxResult.Yes Then Exit Sub
         ExecuteCommand("DELETE FROM Address WHERE [Index] = ?", CInt(cShown.CustomerIndex))
         ExecuteCommand("DELETE FROM Customer WHERE [Index] = ?", CInt(cShown.CustomerIndex))
+        ExecuteCommand("UPDATE Application SET CustomerID = 0, CustomerName = ' ' WHERE CustomerID = ?", CInt(cShown.CustomerIndex))
         If cCustomer.CustomerIndex = cShown.CustomerIndex Then cCustomer = New clsCustomer
         cShown = New clsCustomer
         ShowCustomer()

@@ -19,9 +19,9 @@ Public Class frmSpecifyMeter
     ' In-line (model 240) or insertion (model 241): which group box the meter is edited in.
     Private bInline As Boolean
     Private bLoading As Boolean
-    ' The feature combo boxes of each model, by feature number.
-    Private cboM22Features As New Dictionary(Of Integer, System.Windows.Forms.ComboBox)
-    Private cboM23Features As New Dictionary(Of Integer, System.Windows.Forms.ComboBox)
+    ' The feature combo boxes of each model, by feature number; Nothing where the model has no such feature.
+    Private cboM22Features(11) As System.Windows.Forms.ComboBox
+    Private cboM23Features(11) As System.Windows.Forms.ComboBox
 
     Friend WithEvents gbModelM22 As System.Windows.Forms.GroupBox
     Friend WithEvents gbModelM23 As System.Windows.Forms.GroupBox
@@ -48,6 +48,8 @@ Public Class frmSpecifyMeter
     Friend WithEvents btnOK As System.Windows.Forms.Button
     Friend WithEvents btnCancel As System.Windows.Forms.Button
     Friend WithEvents StatusBar1 As System.Windows.Forms.StatusBar
+    Friend WithEvents StatusBarPanel1 As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents StatusBarPanel2 As System.Windows.Forms.StatusBarPanel
 
     Public Sub New(ByVal frmParentForm As frmApplication)
         MyBase.New()
@@ -91,6 +93,8 @@ Public Class frmSpecifyMeter
         Me.btnOK = New System.Windows.Forms.Button()
         Me.btnCancel = New System.Windows.Forms.Button()
         Me.StatusBar1 = New System.Windows.Forms.StatusBar()
+        Me.StatusBarPanel1 = New System.Windows.Forms.StatusBarPanel()
+        Me.StatusBarPanel2 = New System.Windows.Forms.StatusBarPanel()
         Me.SuspendLayout()
         '
         'gbModelM22
@@ -284,15 +288,44 @@ Public Class frmSpecifyMeter
         'StatusBar1
         '
         Me.StatusBar1.Name = "StatusBar1"
-        Me.StatusBar1.Panels.Add(New System.Windows.Forms.StatusBarPanel() With {.AutoSize = System.Windows.Forms.StatusBarPanelAutoSize.Spring})
-        Me.StatusBar1.Panels.Add(New System.Windows.Forms.StatusBarPanel() With {.Width = 100})
+        Me.StatusBar1.Panels.AddRange(New System.Windows.Forms.StatusBarPanel() {Me.StatusBarPanel1, Me.StatusBarPanel2})
         Me.StatusBar1.ShowPanels = True
+        '
+        'StatusBarPanel1
+        '
+        Me.StatusBarPanel1.AutoSize = System.Windows.Forms.StatusBarPanelAutoSize.Spring
+        Me.StatusBarPanel1.Name = "StatusBarPanel1"
+        '
+        'StatusBarPanel2
+        '
+        Me.StatusBarPanel2.Name = "StatusBarPanel2"
+        Me.StatusBarPanel2.Width = 100
         '
         'frmSpecifyMeter
         '
         Me.CancelButton = Me.btnCancel
         Me.ClientSize = New System.Drawing.Size(864, 440)
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.gbModelM22, Me.gbModelM23, Me.lblModelCode, Me.txtModelCode, Me.lblTag, Me.txtTag, Me.lblSerialNumber, Me.txtSerialNumber, Me.lblNotes, Me.txtNotes, Me.chkDontPrint, Me.lblAvailable, Me.lstAvailable, Me.btnAddAccessory, Me.lblQuantity, Me.nudQuantity, Me.dgvSelected, Me.btnRemoveAccessory, Me.btnOK, Me.btnCancel, Me.StatusBar1})
+        Me.Controls.Add(Me.gbModelM22)
+        Me.Controls.Add(Me.gbModelM23)
+        Me.Controls.Add(Me.lblModelCode)
+        Me.Controls.Add(Me.txtModelCode)
+        Me.Controls.Add(Me.lblTag)
+        Me.Controls.Add(Me.txtTag)
+        Me.Controls.Add(Me.lblSerialNumber)
+        Me.Controls.Add(Me.txtSerialNumber)
+        Me.Controls.Add(Me.lblNotes)
+        Me.Controls.Add(Me.txtNotes)
+        Me.Controls.Add(Me.chkDontPrint)
+        Me.Controls.Add(Me.lblAvailable)
+        Me.Controls.Add(Me.lstAvailable)
+        Me.Controls.Add(Me.btnAddAccessory)
+        Me.Controls.Add(Me.lblQuantity)
+        Me.Controls.Add(Me.nudQuantity)
+        Me.Controls.Add(Me.dgvSelected)
+        Me.Controls.Add(Me.btnRemoveAccessory)
+        Me.Controls.Add(Me.btnOK)
+        Me.Controls.Add(Me.btnCancel)
+        Me.Controls.Add(Me.StatusBar1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -308,20 +341,27 @@ Public Class frmSpecifyMeter
     ''' A label and a combo box for each feature of the model, its choices listed as "code -
     ''' description" with the model's default chosen.
     ''' </summary>
-    Private Sub FillFeatureCombos(ByVal gbModel As System.Windows.Forms.GroupBox, ByVal dtChoices As DataTable, ByVal iModelNumber As Integer, ByVal cboFeatures As Dictionary(Of Integer, System.Windows.Forms.ComboBox))
+    Private Sub FillFeatureCombos(ByVal gbModel As System.Windows.Forms.GroupBox, ByVal dtChoices As DataTable, ByVal iModelNumber As Integer, ByVal cboFeatures() As System.Windows.Forms.ComboBox)
         Dim iTop As Integer = 52
+        Dim i As Integer
         bLoading = True
         For Each drFeature As DataRow In dsgDataSetMeters.Tables("FeatureNums").Rows
             Dim iFeature As Integer = CInt(drFeature.Item("FeatureNumber"))
             Dim drChoices() As DataRow = dtChoices.Select("FeatureNumber = " & iFeature, "Code")
             If drChoices.Length = 0 Then Continue For
-            Dim cboFeature As System.Windows.Forms.ComboBox
-            If cboFeatures.ContainsKey(iFeature) Then
-                cboFeature = cboFeatures(iFeature)
+            Dim cboFeature As System.Windows.Forms.ComboBox = cboFeatures(iFeature)
+            If Not cboFeature Is Nothing Then
                 cboFeature.Items.Clear()
             Else
-                Dim lblFeature As New System.Windows.Forms.Label With {.Location = New System.Drawing.Point(8, iTop + 3), .Size = New System.Drawing.Size(136, 16), .Text = CStr(drFeature.Item("Description"))}
-                cboFeature = New System.Windows.Forms.ComboBox With {.Location = New System.Drawing.Point(152, iTop), .Size = New System.Drawing.Size(336, 21), .DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList, .Tag = iFeature}
+                Dim lblFeature As New System.Windows.Forms.Label
+                lblFeature.Location = New System.Drawing.Point(8, iTop + 3)
+                lblFeature.Size = New System.Drawing.Size(136, 16)
+                lblFeature.Text = CStr(drFeature.Item("Description"))
+                cboFeature = New System.Windows.Forms.ComboBox
+                cboFeature.Location = New System.Drawing.Point(152, iTop)
+                cboFeature.Size = New System.Drawing.Size(336, 21)
+                cboFeature.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+                cboFeature.Tag = iFeature
                 gbModel.Controls.Add(lblFeature)
                 gbModel.Controls.Add(cboFeature)
                 AddHandler cboFeature.SelectedIndexChanged, AddressOf Feature_SelectedIndexChanged
@@ -332,8 +372,11 @@ Public Class frmSpecifyMeter
                 cboFeature.Items.Add(drChoice.Item("OrderCode") & " - " & drChoice.Item("Description"))
             Next
             Dim drDefault() As DataRow = dsgDataSetMeters.Tables("Default").Select("ModelNumber = " & iModelNumber & " AND FeatureNumber = " & iFeature)
-            Dim drDefaultChoice() As DataRow = If(drDefault.Length > 0, dtChoices.Select("Code = " & drDefault(0).Item("Code")), drChoices)
-            cboFeature.SelectedIndex = Array.IndexOf(drChoices, drChoices.First(Function(dr) dr.Item("Code").Equals(drDefaultChoice(0).Item("Code"))))
+            ' The model's default choice, or the first where the model has none.
+            cboFeature.SelectedIndex = 0
+            For i = 0 To drChoices.Length - 1
+                If drDefault.Length > 0 AndAlso CStr(drChoices(i).Item("Code")) = CStr(drDefault(0).Item("Code")) Then cboFeature.SelectedIndex = i
+            Next i
         Next
         bLoading = False
     End Sub
@@ -362,6 +405,11 @@ Public Class frmSpecifyMeter
         Return bInline
     End Function
 
+    Private Function FeatureCombos() As System.Windows.Forms.ComboBox()
+        If IsInline() Then Return cboM22Features
+        Return cboM23Features
+    End Function
+
     Private Function OrderCode(ByVal cboFeature As System.Windows.Forms.ComboBox) As String
         Return Split(cboFeature.Text, " - ")(0)
     End Function
@@ -371,13 +419,18 @@ Public Class frmSpecifyMeter
     ''' meter size (in-line), then the order code of each feature.
     ''' </summary>
     Public Sub UpdateModelCode()
-        Dim cboFeatures As Dictionary(Of Integer, System.Windows.Forms.ComboBox) = If(IsInline(), cboM22Features, cboM23Features)
-        Dim sCode As String = If(IsInline(), InlineModel & "-" & Replace(txtM22MeterSize.Text, " Inch", ""), InsertionModel)
+        Dim cboFeatures() As System.Windows.Forms.ComboBox = FeatureCombos()
+        Dim sCode As String = InsertionModel
 
-        If IsInline() Then cMeter.ProbeLength_MeterSize = txtM22MeterSize.Text
-        For Each iFeature As Integer In cboFeatures.Keys.OrderBy(Function(i) i)
-            CallByName(cMeter, sFeatureFields(iFeature), CallType.Let, OrderCode(cboFeatures(iFeature)))
-            sCode = sCode & "-" & OrderCode(cboFeatures(iFeature))
+        If IsInline() Then
+            sCode = InlineModel & "-" & Replace(txtM22MeterSize.Text, " Inch", "")
+            cMeter.ProbeLength_MeterSize = txtM22MeterSize.Text
+        End If
+        For iFeature As Integer = 0 To cboFeatures.Length - 1
+            If Not cboFeatures(iFeature) Is Nothing Then
+                CallByName(cMeter, sFeatureFields(iFeature), CallType.Let, OrderCode(cboFeatures(iFeature)))
+                sCode = sCode & "-" & OrderCode(cboFeatures(iFeature))
+            End If
         Next
         cMeter.ParentNumber = sCode
         txtModelCode.Text = sCode
@@ -389,13 +442,17 @@ Public Class frmSpecifyMeter
     ''' the application's minimum temperature (ASME limits in deg F, DIN limits in deg C).
     ''' </summary>
     Public Sub SetupMeterFlange()
-        Dim cboFeatures As Dictionary(Of Integer, System.Windows.Forms.ComboBox) = If(IsInline(), cboM22Features, cboM23Features)
-        Dim iConnection As Integer = If(IsInline(), FEATURE_M22_CONNECTION, FEATURE_M23_CONNECTION)
-        If Not cboFeatures.ContainsKey(iConnection) Or Not cboFeatures.ContainsKey(FEATURE_MATERIAL) Then Exit Sub
+        Dim cboFeatures() As System.Windows.Forms.ComboBox = FeatureCombos()
+        Dim iConnection As Integer = FEATURE_M23_CONNECTION
+        Dim dtChoices As DataTable = dsDataSetM23Features.Tables("M23_featurelist")
+        If IsInline() Then
+            iConnection = FEATURE_M22_CONNECTION
+            dtChoices = dsDataSetM22Features.Tables("M22_featurelist")
+        End If
+        If cboFeatures(iConnection) Is Nothing Or cboFeatures(FEATURE_MATERIAL) Is Nothing Then Exit Sub
         Dim cboConnection As System.Windows.Forms.ComboBox = cboFeatures(iConnection)
         Dim sChosen As String = cboConnection.Text
         Dim sMaterial As String = OrderCode(cboFeatures(FEATURE_MATERIAL))
-        Dim dtChoices As DataTable = If(IsInline(), dsDataSetM22Features.Tables("M22_featurelist"), dsDataSetM23Features.Tables("M23_featurelist"))
 
         bLoading = True
         cboConnection.Items.Clear()
@@ -404,7 +461,7 @@ Public Class frmSpecifyMeter
             Dim bAllowed As Boolean = True
             For Each sTable As String In New String() {"FlangeTests_ASME", "FlangeTests_DIN"}
                 For Each drLimit As DataRow In dsgDataSetMeters.Tables(sTable).Select("Material = '" & sMaterial & "' AND Flange = '" & sFlange & "'")
-                    If ConvertTemperatureTo(If(sTable = "FlangeTests_ASME", "deg F", "deg C"), cApplication.cProcessCondMin) < CDbl(drLimit.Item("MinimumTemp")) Then bAllowed = False
+                    If ConvertTemperatureTo(CStr(IIf(sTable = "FlangeTests_ASME", "deg F", "deg C")), cApplication.cProcessCondMin) < CDbl(drLimit.Item("MinimumTemp")) Then bAllowed = False
                 Next
             Next
             If bAllowed Then cboConnection.Items.Add(sFlange & " - " & drChoice.Item("Description"))
@@ -431,7 +488,8 @@ Public Class frmSpecifyMeter
     ''' Starts a new meter from the sized meter's body.
     ''' </summary>
     Public Sub CopySelectedMeterData(ByRef cSelectedMeter As clsSizedMeters)
-        Dim cBody As clsSizedMeters.clsMeterBody = If(cSelectedMeter.MeterType = "MODEL_M22", cSelectedMeter.cMeterM22, cSelectedMeter.cMeterM23)
+        Dim cBody As clsSizedMeters.clsMeterBody = cSelectedMeter.cMeterM23
+        If cSelectedMeter.MeterType = "MODEL_M22" Then cBody = cSelectedMeter.cMeterM22
         cMeter = New clsSpecifiedMeter
         bInline = cSelectedMeter.MeterType = "MODEL_M22"
         cMeter.MeterSizeName = cBody.MeterSizeName
@@ -449,9 +507,17 @@ Public Class frmSpecifyMeter
     End Sub
 
     ''' <summary>
-    ''' Edits a meter already specified: shows its model's features as it has them.
+    ''' Edits a meter already specified: shows its model's features as it has them. A feature
+    ''' with no stored field (a meter read back from the database) takes its order code from the
+    ''' stored model code, whose last parts are the features' order codes in feature order.
     ''' </summary>
     Public Sub SetupSpecifiedMeter(ByVal cSpecifiedMeter As clsSpecifiedMeter)
+        Dim cboFeatures() As System.Windows.Forms.ComboBox
+        Dim sOrderCodes() As String
+        Dim iCode As Integer
+        Dim iFeature As Integer
+        Dim sValue As String
+
         cMeter = cSpecifiedMeter
         bNewMeter = False
         bInline = cMeter.ParentNumber.StartsWith(InlineModel)
@@ -461,12 +527,22 @@ Public Class frmSpecifyMeter
         UpdateM23TextBoxes()
         If bInline Then SetupMeterSize(cMeter.ProbeLength_MeterSize) Else txtM23PipeSize.Text = cMeter.MeterSizeName
         bLoading = True
-        For Each kvFeature As KeyValuePair(Of Integer, System.Windows.Forms.ComboBox) In If(bInline, cboM22Features, cboM23Features)
-            Dim sValue As String = CStr(CallByName(cMeter, sFeatureFields(kvFeature.Key), CallType.Get))
-            For Each sItem As String In kvFeature.Value.Items
-                If Split(sItem, " - ")(0) = sValue Then kvFeature.Value.Text = sItem
-            Next
-        Next
+        cboFeatures = FeatureCombos()
+        sOrderCodes = Split(cMeter.ParentNumber, "-")
+        iCode = sOrderCodes.Length
+        For iFeature = 0 To cboFeatures.Length - 1
+            If Not cboFeatures(iFeature) Is Nothing Then iCode = iCode - 1
+        Next iFeature
+        For iFeature = 0 To cboFeatures.Length - 1
+            If Not cboFeatures(iFeature) Is Nothing Then
+                sValue = CStr(CallByName(cMeter, sFeatureFields(iFeature), CallType.Get))
+                If sValue = "" And iCode >= 0 Then sValue = sOrderCodes(iCode)
+                iCode = iCode + 1
+                For Each sItem As String In cboFeatures(iFeature).Items
+                    If Split(sItem, " - ")(0) = sValue Then cboFeatures(iFeature).Text = sItem
+                Next
+            End If
+        Next iFeature
         bLoading = False
         ShowMeterFields()
         SetupMeterFlange()

@@ -62,4 +62,31 @@ Public Class CustomerTests
             Assert.Equal(1, dsRows.Tables(sTable).Rows.Count)
         Next
     End Sub
+
+    <Fact>
+    Public Sub ApplicationOfADeletedCustomerLoadsWithoutACustomer()
+        Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
+        Using dlgDriver As New TestSupport.DialogDriver(EnterAndSave("Acme Process", True))
+            frmMain.btnCustomer.PerformClick()
+        End Using
+        Using dlgDriver As New TestSupport.DialogDriver(TestSupport.TypeAndOK("Air header"),
+                                                        Sub(frmDialog As Form)
+                                                            Dim frmCust As frmCustomer = CType(frmDialog, frmCustomer)
+                                                            frmCust.btnDelete.PerformClick()
+                                                            frmCust.btnClose.PerformClick()
+                                                        End Sub, TestSupport.Answer(DialogResult.Yes),
+                                                        StoreAndLoadTests.OpenRow(0))
+            MainWindowTests.EnterAirApplication(frmMain)
+            frmMain.btnSizeMeters.PerformClick()
+            frmMain.btnDatabaseStore.PerformClick()
+            frmMain.mnuDeleteCustomer.PerformClick()
+            frmMain.mnuNew.PerformClick()
+            frmMain.btnDatabaseLoad.PerformClick()
+            Application.DoEvents()
+            Assert.Equal(New String() {"Delete Customer: Delete Acme Process?"}, dlgDriver.Messages.ToArray())
+        End Using
+        Assert.Equal("Air header", frmMain.txtApplicationName.Text)
+        Assert.True(cCustomer.CompanyName = "" And cCustomer.CustomerIndex = "")
+        TestSupport.CloseMainWindow(frmMain)
+    End Sub
 End Class

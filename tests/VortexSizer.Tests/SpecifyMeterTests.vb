@@ -69,4 +69,38 @@ Public Class SpecifyMeterTests
         Assert.Equal("CBL-25", cInsertion.SelectedAccessories.Tables(0).Rows(0).Item("ordercode"))
         TestSupport.CloseMainWindow(frmMain)
     End Sub
+
+    <Fact>
+    Public Sub StoredMeterReopensWithItsMaterialAndCode()
+        Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
+        Dim sCodes As New List(Of String)
+        Using dlgDriver As New TestSupport.DialogDriver(Sub(frmDialog As Form)
+                                                           Dim frmSpecify As frmSpecifyMeter = CType(frmDialog, frmSpecifyMeter)
+                                                           Dim cboMaterial As ComboBox = FeatureCombo(frmSpecify.gbModelM22, "C - Carbon")
+                                                           cboMaterial.SelectedIndex = cboMaterial.FindString("C - Carbon")
+                                                           sCodes.Add(frmSpecify.txtModelCode.Text)
+                                                           frmSpecify.btnOK.PerformClick()
+                                                       End Sub)
+            MainWindowTests.EnterAirApplication(frmMain)
+            frmMain.btnSizeMeters.PerformClick()
+            ClickMeterColumn(frmMain, "In-line")
+            frmMain.btnSpecifyMeter.PerformClick()
+        End Using
+        Using dlgDriver As New TestSupport.DialogDriver(TestSupport.TypeAndOK("Air header"), TestSupport.Answer(DialogResult.No),
+                                                        StoreAndLoadTests.OpenRow(0),
+                                                        Sub(frmDialog As Form)
+                                                            sCodes.Add(CType(frmDialog, frmSpecifyMeter).txtModelCode.Text)
+                                                            CType(frmDialog, frmSpecifyMeter).btnCancel.PerformClick()
+                                                        End Sub)
+            frmMain.btnDatabaseStore.PerformClick()
+            frmMain.mnuNew.PerformClick()
+            frmMain.btnDatabaseLoad.PerformClick()
+            Application.DoEvents()
+            Assert.Single(dlgDriver.Messages)
+        End Using
+        Assert.Equal("240-1-1/2-VT-E2-D-DC-V4H-ST-P0-F-C", sCodes(0))
+        Assert.Equal(New String() {sCodes(0), sCodes(0)}, sCodes.ToArray())
+        Assert.Equal(sCodes(0), CType(colSpecifiedMeters(1), clsSpecifiedMeter).ParentNumber)
+        TestSupport.CloseMainWindow(frmMain)
+    End Sub
 End Class
