@@ -11,15 +11,33 @@ Public Class frmPrint
     Friend WithEvents docApplication As System.Drawing.Printing.PrintDocument
 
     Private colMeters As Collection
-    Private lstLines As List(Of String)
+    Private lstLines As ArrayList
     Private iNextLine As Integer
     Private ReadOnly fntSheet As New Font("Arial", 10)
 
     Public Sub New()
         MyBase.New()
-        Me.docApplication = New System.Drawing.Printing.PrintDocument() With {.DocumentName = DATA_SHEET}
-        Me.PrintDialog1 = New System.Windows.Forms.PrintDialog() With {.Document = Me.docApplication, .UseEXDialog = True}
-        Me.PrintPreviewDialog1 = New System.Windows.Forms.PrintPreviewDialog() With {.Document = Me.docApplication}
+        InitializeComponent()
+    End Sub
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.docApplication = New System.Drawing.Printing.PrintDocument()
+        Me.PrintDialog1 = New System.Windows.Forms.PrintDialog()
+        Me.PrintPreviewDialog1 = New System.Windows.Forms.PrintPreviewDialog()
+        '
+        'docApplication
+        '
+        Me.docApplication.DocumentName = DATA_SHEET
+        '
+        'PrintDialog1
+        '
+        Me.PrintDialog1.Document = Me.docApplication
+        Me.PrintDialog1.UseEXDialog = True
+        '
+        'PrintPreviewDialog1
+        '
+        Me.PrintPreviewDialog1.Document = Me.docApplication
+        Me.PrintPreviewDialog1.Name = "PrintPreviewDialog1"
     End Sub
 
     Public Sub PrintCustomerData(ByVal colSpecified As Collection)
@@ -31,14 +49,18 @@ Public Class frmPrint
     End Sub
 
     Private Function Conditions(ByVal sName As String, ByVal sFormat As String, ByVal sUnit As String, ByVal dValues() As Double) As String
-        Return sName & ": " & String.Join(" / ", dValues.Select(Function(d) Format(d, sFormat)).ToArray()) & " " & sUnit
+        Dim sValues(dValues.Length - 1) As String
+        For i As Integer = 0 To dValues.Length - 1
+            sValues(i) = Format(dValues(i), sFormat)
+        Next
+        Return sName & ": " & Join(sValues, " / ") & " " & sUnit
     End Function
 
     ''' <summary>
     ''' The lines of the data sheet, built again for each print or preview.
     ''' </summary>
-    Private Function SheetLines() As List(Of String)
-        Dim lstSheet As New List(Of String)
+    Private Function SheetLines() As ArrayList
+        Dim lstSheet As New ArrayList
         Dim frmHeader As New frmPrintPreferences
         lstSheet.AddRange(frmHeader.HeaderLines())
         frmHeader.Dispose()
@@ -65,13 +87,12 @@ Public Class frmPrint
                 End Select
                 lstSheet.Add("Inside diameter: " & Format(.PipeInsideDiameter, cDefaults.LengthDisplayDigitsFormat) & " " & .ApplicationPipeUnits)
             End With
-            Dim cRows() As clsProcessCondition = {.cProcessCondMin, .cProcessCondNom, .cProcessCondMax}
             lstSheet.Add("Minimum / Nominal / Maximum")
-            lstSheet.Add(Conditions("Flow rate", cDefaults.FlowRateDisplayDigitsFormat, .cProcessCondMax.FlowRateUnit & "/" & .cProcessCondMax.FlowRateTime, cRows.Select(Function(c) c.FlowRateValue).ToArray()))
-            lstSheet.Add(Conditions("Temperature", cDefaults.TemperatureDisplayDigitsFormat, .cProcessCondMax.TemperatureUnit, cRows.Select(Function(c) c.TemperatureValue).ToArray()))
-            lstSheet.Add(Conditions("Pressure", cDefaults.PressureDisplayDigitsFormat, .cProcessCondMax.PressureUnit & " " & .cProcessCondMax.PressureGuageAbsolute, cRows.Select(Function(c) c.PressureValue).ToArray()))
-            lstSheet.Add(Conditions("Density", cDefaults.DensityDisplayDigitsFormat, cDefaults.OutputDensity, cRows.Select(Function(c) ConvertDensityTo(cDefaults.OutputDensity, c)).ToArray()))
-            lstSheet.Add(Conditions("Viscosity", cDefaults.ViscosityDisplayDigitsFormat, cDefaults.OutputViscosity, cRows.Select(Function(c) ConvertViscosityTo(cDefaults.OutputViscosity, c)).ToArray()))
+            lstSheet.Add(Conditions("Flow rate", cDefaults.FlowRateDisplayDigitsFormat, .cProcessCondMax.FlowRateUnit & "/" & .cProcessCondMax.FlowRateTime, New Double() {.cProcessCondMin.FlowRateValue, .cProcessCondNom.FlowRateValue, .cProcessCondMax.FlowRateValue}))
+            lstSheet.Add(Conditions("Temperature", cDefaults.TemperatureDisplayDigitsFormat, .cProcessCondMax.TemperatureUnit, New Double() {.cProcessCondMin.TemperatureValue, .cProcessCondNom.TemperatureValue, .cProcessCondMax.TemperatureValue}))
+            lstSheet.Add(Conditions("Pressure", cDefaults.PressureDisplayDigitsFormat, .cProcessCondMax.PressureUnit & " " & .cProcessCondMax.PressureGuageAbsolute, New Double() {.cProcessCondMin.PressureValue, .cProcessCondNom.PressureValue, .cProcessCondMax.PressureValue}))
+            lstSheet.Add(Conditions("Density", cDefaults.DensityDisplayDigitsFormat, cDefaults.OutputDensity, New Double() {ConvertDensityTo(cDefaults.OutputDensity, .cProcessCondMin), ConvertDensityTo(cDefaults.OutputDensity, .cProcessCondNom), ConvertDensityTo(cDefaults.OutputDensity, .cProcessCondMax)}))
+            lstSheet.Add(Conditions("Viscosity", cDefaults.ViscosityDisplayDigitsFormat, cDefaults.OutputViscosity, New Double() {ConvertViscosityTo(cDefaults.OutputViscosity, .cProcessCondMin), ConvertViscosityTo(cDefaults.OutputViscosity, .cProcessCondNom), ConvertViscosityTo(cDefaults.OutputViscosity, .cProcessCondMax)}))
         End With
 
         If colMeters IsNot Nothing Then
@@ -103,7 +124,7 @@ Public Class frmPrint
         Dim sngTop As Single = e.MarginBounds.Top
         Dim sngLineHeight As Single = fntSheet.GetHeight(e.Graphics)
         Do While iNextLine < lstLines.Count And sngTop + sngLineHeight <= e.MarginBounds.Bottom
-            e.Graphics.DrawString(lstLines(iNextLine), fntSheet, Brushes.Black, e.MarginBounds.Left, sngTop)
+            e.Graphics.DrawString(CStr(lstLines(iNextLine)), fntSheet, Brushes.Black, e.MarginBounds.Left, sngTop)
             sngTop += sngLineHeight
             iNextLine += 1
         Loop

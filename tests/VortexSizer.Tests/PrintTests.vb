@@ -26,7 +26,7 @@ Public Class PrintTests
         Dim lstCodes As New List(Of String)
         Using dlgDriver As New TestSupport.DialogDriver(SpecifyMeterTests.Specify("FT-301", lstCodes), SpecifyMeterTests.Specify("FT-302", lstCodes),
                                                         Sub(frmDialog As Form)
-                                                            CType(frmDialog, frmPrintPreferences).txtFields(0).Text = "Northwind Instruments"
+                                                            CType(frmDialog, frmPrintPreferences).txtCompanyName.Text = "Northwind Instruments"
                                                             CType(frmDialog, frmPrintPreferences).btnOK.PerformClick()
                                                         End Sub)
             MainWindowTests.EnterAirApplication(frmMain)
