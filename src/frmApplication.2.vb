@@ -183,7 +183,7 @@ Partial Public Class frmApplication
                 ' which is hidden next.
                 .Left = 8
                 .Top = 184
-                .Width = 536
+                .Width = gbPipingConfiguration.Width
                 .Height = 208
                 .Visible = True
             End With

@@ -263,7 +263,7 @@ Partial Public Class frmApplication
                     ' kept in step with the other controls if the form layout changes.
                     .Left = 8
                     .Top = 184
-                    .Width = 536
+                    .Width = gbPipingConfiguration.Width
                     .Height = 208
                     .Visible = True
                 End With

@@ -12,6 +12,9 @@ Imports VortexSizer.modSplash
 Partial Public Class frmApplication
     Inherits System.Windows.Forms.Form
     Private fmSplash As frmSplashScreen
+    ' The text box last entered: Mono's ToolBar takes the focus when clicked, so its Cut, Copy
+    ' and Paste act on this one.
+    Private txtEditTarget As TextBox
 
     Friend WithEvents cboPipeOD As System.Windows.Forms.ComboBox
     Friend WithEvents cboPipeSchedule As System.Windows.Forms.ComboBox
@@ -244,7 +247,7 @@ Partial Public Class frmApplication
         End If
 
         frmDataBaseOpen.Dispose()
-        SetupIdealGas()
+        If cboFluidType.Text = "Other Gas" Then SetupIdealGas()
     End Sub
 
     Private Sub DeleteUserLiquid_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteUserLiquid.Click
@@ -268,7 +271,7 @@ Partial Public Class frmApplication
 
         frmDataBaseOpen.Dispose()
 
-        SetupOtherLiquid()
+        If cboFluidType.Text = "Other Liquid" Then SetupOtherLiquid()
     End Sub
 
     Private Sub txtApplicationName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtApplicationName.LostFocus
@@ -456,12 +459,25 @@ Partial Public Class frmApplication
         Me.mnuPaste.Enabled = False
     End Sub
 
+    Private Sub TextBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtApplicationName.Enter, txtInsideDiameter.Enter, txtFlowRateMin.Enter, txtFlowRateNom.Enter, txtFlowRateMax.Enter, txtTemperatureMin.Enter, txtTemperatureNom.Enter, txtTemperatureMax.Enter, txtPressureMin.Enter, txtPressureNom.Enter, txtPressureMax.Enter, txtOtherInsideDiameter.Enter, txtOtherOutsideDia.Enter, txtOtherWallThickness.Enter
+        txtEditTarget = CType(sender, TextBox)
+    End Sub
+
+    ''' <summary>
+    ''' The control Cut, Copy and Paste act on: the focused one, or the text box last entered
+    ''' when the toolbar has the focus.
+    ''' </summary>
+    Private Function EditTarget() As Control
+        If Me.ActiveControl Is ToolBar1 Then Return txtEditTarget
+        Return Me.ActiveControl
+    End Function
+
     Private Sub CutText()
         Try
             ' If the active control is anything other than a TextBox, nothing happens and no
             ' message is shown.
-            If TypeOf Me.ActiveControl Is System.Windows.Forms.TextBox Then
-                Dim txt As System.Windows.Forms.TextBox = CType(Me.ActiveControl, TextBox)
+            If TypeOf EditTarget() Is System.Windows.Forms.TextBox Then
+                Dim txt As System.Windows.Forms.TextBox = CType(EditTarget(), TextBox)
                 txt.Cut()
             End If
         Catch
@@ -475,8 +491,8 @@ Partial Public Class frmApplication
     Private Sub CopyText()
         Try
             ' Same rule as CutText: only a focused TextBox is acted on.
-            If TypeOf Me.ActiveControl Is System.Windows.Forms.TextBox Then
-                Dim txt As System.Windows.Forms.TextBox = CType(Me.ActiveControl, TextBox)
+            If TypeOf EditTarget() Is System.Windows.Forms.TextBox Then
+                Dim txt As System.Windows.Forms.TextBox = CType(EditTarget(), TextBox)
                 txt.Copy()
             End If
         Catch
@@ -489,8 +505,8 @@ Partial Public Class frmApplication
     Private Sub PasteText()
         Try
             ' Same rule as CutText: only a focused TextBox receives the paste.
-            If TypeOf Me.ActiveControl Is System.Windows.Forms.TextBox Then
-                Dim txt As System.Windows.Forms.TextBox = CType(Me.ActiveControl, TextBox)
+            If TypeOf EditTarget() Is System.Windows.Forms.TextBox Then
+                Dim txt As System.Windows.Forms.TextBox = CType(EditTarget(), TextBox)
                 txt.Paste()
             End If
         Catch
@@ -528,8 +544,21 @@ Partial Public Class frmApplication
 
     Private Sub mnuChangeUnits_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuChangeUnits.Click
         Dim frmChangeUnits As VortexSizer.frmChangeUnits = New VortexSizer.frmChangeUnits
-        frmChangeUnits.ShowDialog()
+        Dim cboUnits() As ComboBox = {cboFlowRateUnit, cboFlowRateTime, cboTemperatureUnits, cboPressureUnit, cboAbsoluteGuage}
+        Dim sSelected(cboUnits.Length - 1) As String
+        Dim i As Integer
 
+        For i = 0 To cboUnits.Length - 1
+            sSelected(i) = cboUnits(i).Text
+        Next i
+        frmChangeUnits.ShowDialog()
+        frmChangeUnits.Dispose()
+
+        ' The unit lists offer the changed tables at once, keeping each selected unit that is still there.
+        SetupProcessUnits()
+        For i = 0 To cboUnits.Length - 1
+            If cboUnits(i).Items.Contains(sSelected(i)) Then cboUnits(i).Text = sSelected(i)
+        Next i
     End Sub
 
     Private Sub txtFlowRateMax_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateMax.LostFocus

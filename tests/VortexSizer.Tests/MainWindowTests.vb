@@ -100,4 +100,27 @@ Public Class MainWindowTests
         Assert.False(frmMain.gbSizedMeters.Visible)
         TestSupport.CloseMainWindow(frmMain)
     End Sub
+
+    <Fact>
+    Public Sub NewApplicationKeepsTheProcessGroupWideAndToolbarCopyPasteWork()
+        Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
+        Dim miButtonClick = GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Using dlgDriver As New TestSupport.DialogDriver()
+            frmMain.mnuNew.PerformClick()
+            Assert.Equal(frmMain.gbPipingConfiguration.Width, frmMain.gbProcessConditions.Width)
+            frmMain.txtFlowRateMin.Text = "10"
+            frmMain.txtFlowRateMin.Focus()
+            frmMain.txtFlowRateMin.SelectAll()
+            frmMain.ToolBar1.Focus()
+            miButtonClick.Invoke(frmMain.ToolBar1, New Object() {New ToolBarButtonClickEventArgs(frmMain.tbCopy)})
+            frmMain.txtFlowRateNom.Focus()
+            frmMain.txtFlowRateNom.SelectAll()
+            frmMain.ToolBar1.Focus()
+            miButtonClick.Invoke(frmMain.ToolBar1, New Object() {New ToolBarButtonClickEventArgs(frmMain.tbPaste)})
+            Assert.Empty(dlgDriver.Messages)
+        End Using
+        Assert.Same(frmMain.ToolBar1, frmMain.ActiveControl)
+        Assert.Equal("10", frmMain.txtFlowRateNom.Text)
+        TestSupport.CloseMainWindow(frmMain)
+    End Sub
 End Class
