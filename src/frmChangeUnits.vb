@@ -162,6 +162,7 @@ Public Class frmChangeUnits
         drUnit.Item("keyorder") = dtUnits.Rows.Count + 1
         dtUnits.Rows.Add(drUnit)
         dgvUnits.CurrentCell = dgvUnits.Rows(dgvUnits.Rows.Count - 1).Cells("abbrv")
+        dgvUnits.Focus()
     End Sub
 
     ''' <summary>
