@@ -550,7 +550,8 @@ Partial Public Class frmApplication
         'Now, reload the database...
         Call LoadApplicationFromDatabase()
         'Now, refresh the display
-        Call ResetForm()
+        ' Only the sized-meter layout needs it: with "Add/Edit Fluid", ResetForm opens the fluid dialog.
+        If btnAddEditFluid.Text = "Application" Then Call ResetForm()
         ' Nothing is unsaved right after a load or reset, so the Store button and toolbar button 6
         ' are disabled.
         bApplicationChangesMade = False

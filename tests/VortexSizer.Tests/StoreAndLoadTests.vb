@@ -70,6 +70,39 @@ Public Class StoreAndLoadTests
     End Sub
 
     <Fact>
+    Public Sub StoredUserLiquidLoadsBackWithoutTheFluidDialog()
+        Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
+        Using dlgDriver As New TestSupport.DialogDriver(Sub(frmDialog As Form)
+                                                           Dim frmLiquid As frmOtherLiquid = CType(frmDialog, frmOtherLiquid)
+                                                           frmLiquid.txtName.Text = "TestLiqA"
+                                                           frmLiquid.txtDensity.Text = "1100"
+                                                           frmLiquid.cboDensityUnit.Text = "kg/m^3"
+                                                           frmLiquid.txtViscosity.Text = "2.5"
+                                                           frmLiquid.btnOK.PerformClick()
+                                                       End Sub, TestSupport.TypeAndOK("LiqApp"), TestSupport.Answer(DialogResult.No))
+            frmMain.mnuAddOtherLiquid.PerformClick()
+            MainWindowTests.EnterAirApplication(frmMain)
+            frmMain.cboFluidType.Text = "Other Liquid"
+            frmMain.cboFluid.Text = "TestLiqA"
+            frmMain.UpdateCalculatedData()
+            frmMain.btnDatabaseStore.PerformClick()
+            Application.DoEvents()
+        End Using
+        ' A dialog other than the list fails its handler, and the failure is one of the messages.
+        Using dlgDriver As New TestSupport.DialogDriver(OpenRow(0), Sub(frmDialog As Form) Throw New Exception(frmDialog.Text & " was shown"))
+            frmMain.mnuNew.PerformClick()
+            Assert.Equal("Add/Edit Fluid", frmMain.btnAddEditFluid.Text)
+            frmMain.btnDatabaseLoad.PerformClick()
+            Application.DoEvents()
+            Assert.Empty(dlgDriver.Messages)
+        End Using
+        Assert.Equal("TestLiqA", frmMain.cboFluid.Text)
+        ' 1100 kg/m^3 is 68.671 lb/ft^3.
+        Assert.Equal("68.671", frmMain.lblDensityMax.Text)
+        TestSupport.CloseMainWindow(frmMain)
+    End Sub
+
+    <Fact>
     Public Sub DatabaseLoadOnNewDatabasesShowsAnEmptyList()
         Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
         Dim iRows As Integer = -1
