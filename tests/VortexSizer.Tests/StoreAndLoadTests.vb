@@ -72,14 +72,7 @@ Public Class StoreAndLoadTests
     <Fact>
     Public Sub StoredUserLiquidLoadsBackWithoutTheFluidDialog()
         Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
-        Using dlgDriver As New TestSupport.DialogDriver(Sub(frmDialog As Form)
-                                                           Dim frmLiquid As frmOtherLiquid = CType(frmDialog, frmOtherLiquid)
-                                                           frmLiquid.txtName.Text = "TestLiqA"
-                                                           frmLiquid.txtDensity.Text = "1100"
-                                                           frmLiquid.cboDensityUnit.Text = "kg/m^3"
-                                                           frmLiquid.txtViscosity.Text = "2.5"
-                                                           frmLiquid.btnOK.PerformClick()
-                                                       End Sub, TestSupport.TypeAndOK("LiqApp"), TestSupport.Answer(DialogResult.No))
+        Using dlgDriver As New TestSupport.DialogDriver(UserFluidTests.EnterLiquid("TestLiqA", "1100", "2.5"), TestSupport.TypeAndOK("LiqApp"), TestSupport.Answer(DialogResult.No))
             frmMain.mnuAddOtherLiquid.PerformClick()
             MainWindowTests.EnterAirApplication(frmMain)
             frmMain.cboFluidType.Text = "Other Liquid"

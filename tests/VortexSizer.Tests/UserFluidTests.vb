@@ -1,5 +1,19 @@
 Public Class UserFluidTests
 
+    ''' <summary>
+    ''' An Other Liquid dialog handler that enters a liquid with its density in kg/m^3 and presses OK.
+    ''' </summary>
+    Friend Shared Function EnterLiquid(ByVal sName As String, ByVal sDensity As String, ByVal sViscosity As String) As Action(Of Form)
+        Return Sub(frmDialog As Form)
+                   Dim frmLiquid As frmOtherLiquid = CType(frmDialog, frmOtherLiquid)
+                   frmLiquid.txtName.Text = sName
+                   frmLiquid.txtDensity.Text = sDensity
+                   frmLiquid.cboDensityUnit.Text = "kg/m^3"
+                   frmLiquid.txtViscosity.Text = sViscosity
+                   frmLiquid.btnOK.PerformClick()
+               End Sub
+    End Function
+
     <Fact>
     Public Sub GasAddedInTheDialogIsListedAndItsDensityComesFromZAndGs()
         Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
@@ -32,14 +46,7 @@ Public Class UserFluidTests
     <Fact>
     Public Sub LiquidDensityEnteredInKgPerCubicMetreIsConvertedOnTheMainForm()
         Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
-        Using dlgDriver As New TestSupport.DialogDriver(Sub(frmDialog As Form)
-                                                           Dim frmLiquid As frmOtherLiquid = CType(frmDialog, frmOtherLiquid)
-                                                           frmLiquid.txtName.Text = "Brine"
-                                                           frmLiquid.txtDensity.Text = "1200"
-                                                           frmLiquid.cboDensityUnit.Text = "kg/m^3"
-                                                           frmLiquid.txtViscosity.Text = "1.5"
-                                                           frmLiquid.btnOK.PerformClick()
-                                                       End Sub)
+        Using dlgDriver As New TestSupport.DialogDriver(EnterLiquid("Brine", "1200", "1.5"))
             frmMain.mnuAddOtherLiquid.PerformClick()
             MainWindowTests.EnterAirApplication(frmMain)
             frmMain.cboFluidType.Text = "Other Liquid"
