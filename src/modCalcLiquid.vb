@@ -46,10 +46,9 @@ Module modCalcLiquid
 
             'Test to see if the solution is negative
             If DensityValue <= 0 Then
-                ' A zero or negative result warns the user and is then sign-flipped, so a positive
-                ' density is stored. Zero stays zero.
+                ' A zero or negative result warns the user and is stored as calculated, so the
+                ' density shown is the one the warning names.
                 MsgBox("The calculated Density is negative; this is not physically possible." & ChrW(13) & "Please check the values entered and the units.", MsgBoxStyle.Critical, "Negative Density")
-                DensityValue = -DensityValue
             End If
 
             'Set density

@@ -103,7 +103,7 @@ Module modCalcRealGas
 			End If
 		Loop 
 		' Without convergence, Z falls back to 1, which is the ideal gas value.
-		If intIterator >= 25 Then dblTempZnew = 1 'further correction
+		If Not blnConverged Then dblTempZnew = 1 'further correction
 		
 		GasZ = dblTempZnew
 		

@@ -385,9 +385,9 @@ Module modConversion
                         Case FR_ACT
                             flowrate_to_factor = (ConvertDensityTo("lb/ft^3", ProcessCondition))
                         Case FR_STD
-                            flowrate_to_factor = (1.0 / ConvertDensityTo("lb/ft^3", Application.cStandardConditions))
+                            flowrate_to_factor = (ConvertDensityTo("lb/ft^3", Application.cStandardConditions))
                         Case FR_NORM
-                            flowrate_to_factor = (1.0 / ConvertDensityTo("lb/ft^3", Application.cNormalConditions))
+                            flowrate_to_factor = (ConvertDensityTo("lb/ft^3", Application.cNormalConditions))
                     End Select
 
                 Case FR_STD
@@ -395,9 +395,9 @@ Module modConversion
                         Case FR_ACT
                             flowrate_to_factor = ConvertDensityTo("lb/ft^3", ProcessCondition) / (ConvertDensityTo("lb/ft^3", Application.cStandardConditions))
                         Case FR_MASS
-                            flowrate_to_factor = (ConvertDensityTo("lb/ft^3", Application.cStandardConditions))
-                        Case FR_STD
-                            flowrate_to_factor = (ConvertDensityTo("lb/ft^3", ProcessCondition)) / ConvertDensityTo("lb/ft^3", Application.cNormalConditions)
+                            flowrate_to_factor = 1.0 / (ConvertDensityTo("lb/ft^3", Application.cStandardConditions))
+                        Case FR_NORM
+                            flowrate_to_factor = (ConvertDensityTo("lb/ft^3", Application.cNormalConditions)) / ConvertDensityTo("lb/ft^3", Application.cStandardConditions)
                     End Select
 
                 Case FR_NORM
@@ -405,9 +405,9 @@ Module modConversion
                         Case FR_ACT
                             flowrate_to_factor = (ConvertDensityTo("lb/ft^3", ProcessCondition)) / (ConvertDensityTo("lb/ft^3", Application.cNormalConditions))
                         Case FR_MASS
-                            flowrate_to_factor = (ConvertDensityTo("lb/ft^3", Application.cNormalConditions))
+                            flowrate_to_factor = 1.0 / (ConvertDensityTo("lb/ft^3", Application.cNormalConditions))
                         Case FR_STD
-                            flowrate_to_factor = (ConvertDensityTo("lb/ft^3", ProcessCondition)) / (ConvertDensityTo("lb/ft^3", Application.cStandardConditions))
+                            flowrate_to_factor = (ConvertDensityTo("lb/ft^3", Application.cStandardConditions)) / (ConvertDensityTo("lb/ft^3", Application.cNormalConditions))
                     End Select
 
             End Select

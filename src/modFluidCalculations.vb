@@ -32,7 +32,7 @@ Module modFluidCalculations
     ''' </summary>
     Public Function CalcVelocityFromRe(ByVal dblCalcRe As Double, ByVal dblInsideDiameter As Double, ByRef ProcessConditions As clsProcessCondition) As Double
 
-        Const FACTOR1 As Double = 0.008063616
+        Const FACTOR1 As Double = 0.0080636616
         Dim dblFLD1 As Double
         Dim dblDensity As Double
         Dim dblVelocity As Double

@@ -38,7 +38,7 @@ Module modMeterSizing
         MinMeasuredVelocity(cLocalPipeData, cMeters)
 
         cLocalPipeData.PipeAreaValue = 3.141592502593994 * ((cLocalPipeData.PipeInsideDiameter / 2) ^ 2)
-        cLocalPipeData.PipeAreaUnits = cApplication.cPipeData.ApplicationPipeUnits
+        cLocalPipeData.PipeAreaUnits = cLocalPipeData.ApplicationPipeUnits
 
         ' The conversion below receives the minimum-condition density and viscosity along with the
         ' flow.
@@ -170,7 +170,7 @@ Module modMeterSizing
         End If
 
         cLocalPipeData.PipeAreaValue = 3.141592502593994 * ((cLocalPipeData.PipeInsideDiameter / 2) ^ 2)
-        cLocalPipeData.PipeAreaUnits = cApplication.cPipeData.ApplicationPipeUnits
+        cLocalPipeData.PipeAreaUnits = cLocalPipeData.ApplicationPipeUnits
 
         cDataFromInput.DensityValue = cApplication.cProcessCondMax.DensityValue
         cDataFromInput.DensityUnit = cApplication.cProcessCondMax.DensityUnit
@@ -579,7 +579,7 @@ Module modMeterSizing
             ' the unit is not listed.
             index = dataView.Find(cApplication.cProcessCondMin.FlowRateUnit)
 
-            If index = 0 Then
+            If index = -1 Then
                 rowMinFlow(Idx) = Format(cMeter.MeterMinimumFlow, cDefaults.VolumeDisplayDigitsFormat.ToString) & " " & cMeter.MeterMinimumFlowUnit
             Else
                 rowMinFlow(Idx) = Format(cMeter.MeterMinimumFlow, cDefaults.MassDisplayDigitsFormat.ToString) & " " & cMeter.MeterMinimumFlowUnit
@@ -587,9 +587,9 @@ Module modMeterSizing
 
             dataView.Table = dsgDataSetUnits.Tables("mass")
             dataView.Sort = "abbrv ASC"
-            index = dataView.Find(cApplication.cProcessCondMin.FlowRateUnit)
+            index = dataView.Find(cApplication.cProcessCondMax.FlowRateUnit)
 
-            If index = 0 Then
+            If index = -1 Then
                 rowMaxFlow(Idx) = Format(cMeter.MeterMaximumFlow, cDefaults.VolumeDisplayDigitsFormat.ToString) & " " & cMeter.MeterMaximumFlowUnit
             Else
                 rowMaxFlow(Idx) = Format(cMeter.MeterMaximumFlow, cDefaults.MassDisplayDigitsFormat.ToString) & " " & cMeter.MeterMaximumFlowUnit

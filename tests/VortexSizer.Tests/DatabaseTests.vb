@@ -16,6 +16,21 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub MassStandardAndNormalFlowsConvertThroughTheReferenceDensities()
+        TestSupport.StartUp()
+        cApplication.cStandardConditions.DensityValue = 0.0763 : cApplication.cStandardConditions.DensityUnit = "lb/ft^3"
+        cApplication.cNormalConditions.DensityValue = 0.0807 : cApplication.cNormalConditions.DensityUnit = "lb/ft^3"
+        Dim cCondition As New clsProcessCondition With {.DensityValue = 0.58, .DensityUnit = "lb/ft^3", .FlowRateTime = "hr"}
+        Dim dNormalCubicFoot As Double = 1 / 35.3146667
+        For Each oCase In {Tuple.Create(76.3, "lb", "SCF/hr", 1000.0), Tuple.Create(1000.0, "SCF", "lb/hr", 76.3),
+                           Tuple.Create(80.7, "lb", "Nm^3/hr", 1000 * dNormalCubicFoot), Tuple.Create(dNormalCubicFoot, "Nm^3", "lb/hr", 0.0807),
+                           Tuple.Create(dNormalCubicFoot, "Nm^3", "SCF/hr", 0.0807 / 0.0763), Tuple.Create(1.0, "SCF", "Nm^3/hr", 0.0763 / 0.0807 * dNormalCubicFoot)}
+            cCondition.FlowRateValue = oCase.Item1 : cCondition.FlowRateUnit = oCase.Item2
+            Assert.Equal(oCase.Item4, modConversion.ConvertFlowRateTo(oCase.Item3, cCondition, cApplication), 6)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub MetersThatFitAFourInchPipe()
         TestSupport.StartUp()
         With cApplication.cPipeData

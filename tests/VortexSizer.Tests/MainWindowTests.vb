@@ -38,11 +38,15 @@ Public Class MainWindowTests
             ' Air at 70 deg F and 114.7 psia: about 0.58 lb/ft^3.
             Assert.InRange(CDbl(frmMain.lblDensityMin.Text), 0.56, 0.6)
             Assert.True(frmMain.btnSizeMeters.Enabled)
+            ' A volume flow takes the volume display format, as set in Options.
+            cDefaults.VolumeDisplayDigitsFormat = "0.0"
             frmMain.btnSizeMeters.PerformClick()
             Application.DoEvents()
             Assert.Empty(dlgDriver.Messages)
         End Using
         Assert.True(frmMain.gbSizedMeters.Visible)
+        Assert.Matches("^[0-9]+\.[0-9] ft\^3/min$", CStr(frmMain.dgvSizedMeters.Rows(3).Cells(1).Value))
+        Assert.Matches("^[0-9]+\.[0-9] ft\^3/min$", CStr(frmMain.dgvSizedMeters.Rows(4).Cells(1).Value))
         Dim sTypes As New List(Of String)
         For iColumn As Integer = 1 To frmMain.dgvSizedMeters.ColumnCount - 1
             sTypes.Add(CStr(frmMain.dgvSizedMeters.Rows(0).Cells(iColumn).Value) & " " & CStr(frmMain.dgvSizedMeters.Rows(1).Cells(iColumn).Value))
@@ -96,7 +100,15 @@ Public Class MainWindowTests
             frmMain.btnSizeMeters.PerformClick()
             Application.DoEvents()
             Assert.Contains(dlgDriver.Messages, Function(sMessage) sMessage.Contains("cannot exceed 750.0"))
+            ' Past the zero point of its density correlation a liquid is warned of, and its
+            ' density is shown as calculated.
+            frmMain.cboFluidType.Text = "Liquid"
+            frmMain.cboFluid.Text = "Acetone"
+            frmMain.txtTemperatureMax.Text = "2000"
+            frmMain.UpdateCalculatedData()
+            Assert.Contains(dlgDriver.Messages, Function(sMessage) sMessage.StartsWith("Negative Density"))
         End Using
+        Assert.True(CDbl(frmMain.lblDensityMax.Text) < 0)
         Assert.False(frmMain.gbSizedMeters.Visible)
         TestSupport.CloseMainWindow(frmMain)
     End Sub
