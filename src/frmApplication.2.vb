@@ -15,7 +15,7 @@ Partial Public Class frmApplication
     End Sub
 
     Private Sub mnuExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuExit.Click
-        End
+        btnExit_Click(sender, e)
     End Sub
 
     Private Sub mnuOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuOpen.Click
@@ -325,6 +325,7 @@ Partial Public Class frmApplication
 
                 cboPipeOD.Visible = True
                 cboPipeSchedule.Visible = True
+                lblSchedule.Text = "Schedule"
                 lblSchedule.Visible = True
 
                 cboDIN_Number.Visible = False
@@ -453,9 +454,9 @@ Partial Public Class frmApplication
 
         ''Calculate and store the calculation results
         Try
-            ' A zero wall is rejected here; the outside diameter is recomputed only when the wall
-            ' converts.
-            If CDbl(txtOtherWallThickness.Text) = 0 Then
+            ' A zero or negative wall is rejected here; the outside diameter is recomputed only when
+            ' the wall converts.
+            If CDbl(txtOtherWallThickness.Text) <= 0 Then
                 Err.Raise(1001)
             End If
 
@@ -497,6 +498,7 @@ Partial Public Class frmApplication
         dvInfo.Sort = "KeyOrder ASC"
         iRecords = dvInfo.Count
 
+        cboPipeOD.Items.Clear()
         For i = 0 To iRecords - 1
             cboPipeOD.Items.Add(dvInfo.Item(i).Item("NomOD"))
         Next

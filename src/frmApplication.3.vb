@@ -114,11 +114,11 @@ Partial Public Class frmApplication
         Try
             ' FormatNumber rounds to one decimal and returns a string, which is converted back to
             ' Double. For example, "52.48" becomes 52.5 and "3.91" becomes 3.9, so the outside
-            ' diameter shows "56.4". Grouping is off so values of 1000 or more convert back
-            ' without separators.
+            ' diameter, a wall on each side, shows "60.3". Grouping is off so values of 1000 or
+            ' more convert back without separators.
             dDI = FormatNumber(txtOtherInsideDiameter.Text, NumDigitsAfterDecimal:=1, UseParensForNegativeNumbers:=TriState.False, IncludeLeadingDigit:=TriState.True, GroupDigits:=TriState.False)
             dWT = FormatNumber(txtOtherWallThickness.Text, NumDigitsAfterDecimal:=1, UseParensForNegativeNumbers:=TriState.False, IncludeLeadingDigit:=TriState.True, GroupDigits:=TriState.False)
-            dOD = dDI + dWT
+            dOD = dDI + (2 * dWT)
             txtOtherOutsideDia.Text = FormatNumber(dOD, NumDigitsAfterDecimal:=1, UseParensForNegativeNumbers:=TriState.False, IncludeLeadingDigit:=TriState.True, GroupDigits:=TriState.False)
 
         Catch
@@ -602,6 +602,7 @@ Partial Public Class frmApplication
             Me.lblPipeVelocityUnits.Text = cDefaults.OutputVelocityLength.ToString & "/" & cDefaults.OutputVelocityTime.ToString
             UpdateCalculatedData()
         End If
+        dlgUnits.Dispose()
 
     End Sub
 

@@ -114,6 +114,21 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub OtherPipeAddsAWallOnEachSideAndAnsiSizesAreListedOnce()
+        Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
+        Dim iSizes As Integer = frmMain.cboPipeOD.Items.Count
+        Using dlgDriver As New TestSupport.DialogDriver()
+            frmMain.cboTypeOfPipe.Text = "Other"
+            ' 28.5 inside and a 0.5 wall.
+            Assert.Equal("29.5", frmMain.txtOtherOutsideDia.Text)
+            frmMain.cboTypeOfPipe.Text = "ANSI Pipe"
+            Assert.Empty(dlgDriver.Messages)
+        End Using
+        Assert.Equal(iSizes, frmMain.cboPipeOD.Items.Count)
+        TestSupport.CloseMainWindow(frmMain)
+    End Sub
+
+    <Fact>
     Public Sub NewApplicationKeepsTheProcessGroupWideAndToolbarCopyPasteWork()
         Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
         Dim miButtonClick = GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
