@@ -79,4 +79,24 @@ Partial Friend NotInheritable Class MySettings
             Return CType(Me("unitsConnectionString"),String)
         End Get
     End Property
+    
+    ' The quote mail account: its password is set in VortexSizer.exe.config where the program is
+    ' installed, and is not kept in the program.
+    <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("quoteuser")>  _
+    Public ReadOnly Property QuoteMailUserName() As String
+        Get
+            Return CType(Me("QuoteMailUserName"),String)
+        End Get
+    End Property
+    
+    <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+    Public ReadOnly Property QuoteMailPassword() As String
+        Get
+            Return CType(Me("QuoteMailPassword"),String)
+        End Get
+    End Property
 End Class

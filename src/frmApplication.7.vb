@@ -149,6 +149,7 @@ Partial Public Class frmApplication
 					Dim iRowSelected As Integer = cCustomer.GetCustomerIndex(OleDbConNewApps, OleDbDaNewApps, frmCustDlg.DataGrid1.CurrentRowIndex)
 					cCustomer.ReadCustomerInformation(OleDbConNewApps, OleDbDaNewApps, iRowSelected)
 				End If
+				frmCustDlg.Dispose()
 			End If
 		End If
 

@@ -303,6 +303,7 @@ Partial Public Class frmApplication
                         SaveMeterForEmail()
                         SendEmail(frmEmailMessage.txtEmailMessage.Text.ToString, frmEmailMessage.txtSenderEmail.Text.ToString, frmEmailMessage.txtEmailTo.Text.ToString)
                         SpecifiedMeter = Nothing
+                        frmEmailMessage.Dispose()
                         Exit Sub
                     End If
                 Next SpecifiedMeter

@@ -607,8 +607,8 @@ Module modDatabaseAccess
         End If
         '
         oledbDataAdapterMeter.Fill(dsDataSet)
-        ' With no saved meters for this application, colSpecifiedMeters is left as it was and not
-        ' cleared.
+        ' With no saved meters for this application, colSpecifiedMeters is set to Nothing, so no
+        ' meters of an application loaded before stay.
         If dsDataSet.Tables(0).Rows.Count > 0 Then
             ' Both branches end with a new, empty collection.
             If colSpecifiedMeters Is Nothing Then
@@ -670,6 +670,8 @@ Module modDatabaseAccess
                 oledbConnection.Close()
 
             Next
+        Else
+            colSpecifiedMeters = Nothing
         End If
 
         dsDataSet.Dispose()

@@ -240,6 +240,8 @@ Module modFileIO
                     cNewMeter.SpecialNotes = cNewMeter.SpecialNotes & vbCrLf
                     sLine = cInfoEncriptor.DecriptString(sr.ReadLine)
                 Loop
+                ' The notes were written with one line break after them, which is not part of them.
+                cNewMeter.SpecialNotes = Left(cNewMeter.SpecialNotes, Len(cNewMeter.SpecialNotes) - 2)
 
                 'Set this after special notes
                 sLine = cInfoEncriptor.DecriptString(sr.ReadLine)
@@ -496,8 +498,8 @@ Module modFileIO
             objMessage.Attachments.Add(at)
 
             objMessage.Fields.Add("http://schemas.microsoft.com/cdo/configuration/smtpauthenticate", 1)  ' basic (cleartext) authentication
-            objMessage.Fields.Add("http://schemas.microsoft.com/cdo/configuration/sendusername", "quoteuser")  ' send account
-            objMessage.Fields.Add("http://schemas.microsoft.com/cdo/configuration/sendpassword", "<SMTP_PASSWORD>")  ' password
+            objMessage.Fields.Add("http://schemas.microsoft.com/cdo/configuration/sendusername", MySettings.Default.QuoteMailUserName)  ' send account
+            objMessage.Fields.Add("http://schemas.microsoft.com/cdo/configuration/sendpassword", MySettings.Default.QuoteMailPassword)  ' password
 
             objMessage.Fields.Add("http://schemas.microsoft.com/cdo/configuration/sendusing", 2)
             objMessage.Fields.Add("http://schemas.microsoft.com/cdo/configuration/smtpserver", "mail.quotes.example")
@@ -529,6 +531,7 @@ Module modFileIO
                     'this sends the email containing this meter data
                     SendEmail(frmEmail.txtEmailMessage.Text.ToString, frmEmail.txtSenderEmail.Text.ToString, frmEmail.txtEmailTo.Text.ToString)
                     cSpecMeter = Nothing
+                    frmEmail.Dispose()
                     Exit Sub
                 End If
             Next cSpecMeter

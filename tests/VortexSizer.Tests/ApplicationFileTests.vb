@@ -61,7 +61,7 @@ Public Class ApplicationFileTests
         Assert.Equal("FT-102", cSecond.TagNumber)
         Assert.True(cSecond.PrintInfo)
         Assert.False(CType(colSpecifiedMeters(1), clsSpecifiedMeter).PrintInfo)
-        Assert.Equal("Line 1" & vbCrLf & "Line 2" & vbCrLf, cSecond.SpecialNotes)
+        Assert.Equal("Line 1" & vbCrLf & "Line 2", cSecond.SpecialNotes)
         Assert.Equal("CBL-25", cSecond.SelectedAccessories.Tables(0).Rows(0).Item("ordercode"))
     End Sub
 

@@ -74,6 +74,9 @@ Public Class SpecifyMeterTests
     Public Sub StoredMeterReopensWithItsMaterialAndCode()
         Dim frmMain As frmApplication = TestSupport.ShowMainWindow()
         Dim sCodes As New List(Of String)
+        ' An application without meters is stored first.
+        StoreAndLoadTests.StoreAirApplication(frmMain, "Nitrogen blanket", "Nitrogen")
+        frmMain.mnuNew.PerformClick()
         Using dlgDriver As New TestSupport.DialogDriver(Sub(frmDialog As Form)
                                                            Dim frmSpecify As frmSpecifyMeter = CType(frmDialog, frmSpecifyMeter)
                                                            Dim cboMaterial As ComboBox = FeatureCombo(frmSpecify.gbModelM22, "C - Carbon")
@@ -87,7 +90,7 @@ Public Class SpecifyMeterTests
             frmMain.btnSpecifyMeter.PerformClick()
         End Using
         Using dlgDriver As New TestSupport.DialogDriver(TestSupport.TypeAndOK("Air header"), TestSupport.Answer(DialogResult.No),
-                                                        StoreAndLoadTests.OpenRow(0),
+                                                        StoreAndLoadTests.OpenRow(1),
                                                         Sub(frmDialog As Form)
                                                             sCodes.Add(CType(frmDialog, frmSpecifyMeter).txtModelCode.Text)
                                                             CType(frmDialog, frmSpecifyMeter).btnCancel.PerformClick()
@@ -101,6 +104,13 @@ Public Class SpecifyMeterTests
         Assert.Equal("240-1-1/2-VT-E2-D-DC-V4H-ST-P0-F-C", sCodes(0))
         Assert.Equal(New String() {sCodes(0), sCodes(0)}, sCodes.ToArray())
         Assert.Equal(sCodes(0), CType(colSpecifiedMeters(1), clsSpecifiedMeter).ParentNumber)
+        ' Loaded next from the toolbar, the application without meters keeps none of them.
+        Using dlgDriver As New TestSupport.DialogDriver(StoreAndLoadTests.OpenRow(0))
+            GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frmMain.ToolBar1, New Object() {New ToolBarButtonClickEventArgs(frmMain.tbDatabaseLoad)})
+            Application.DoEvents()
+        End Using
+        Assert.Equal("Nitrogen blanket", frmMain.txtApplicationName.Text)
+        Assert.Null(colSpecifiedMeters)
         TestSupport.CloseMainWindow(frmMain)
     End Sub
 End Class
