@@ -206,7 +206,7 @@ Partial Public Class frmApplication
             CollectApplicationData()
             ' All three conditions are compared in deg F whatever unit was entered, so a 400 deg C
             ' entry becomes 752 deg F and is rejected. The limit is 750 deg F (398.88 deg C).
-            If ConvertTemperatureTo("deg F", cApplication.cProcessCondMin) > 750.0# Or ConvertTemperatureTo("deg F", cApplication.cProcessCondNom) > 750.0# Or ConvertTemperatureTo("deg F", cApplication.cProcessCondMax) > 750.0# Then
+            If ConvertTemperatureTo("deg F", cApplication.cProcessCondMin) > MAXIMUM_TEMPERATURE Or ConvertTemperatureTo("deg F", cApplication.cProcessCondNom) > MAXIMUM_TEMPERATURE Or ConvertTemperatureTo("deg F", cApplication.cProcessCondMax) > MAXIMUM_TEMPERATURE Then
                 MsgBox("Temperature value cannot exceed 750.0°F (398.88°C)" & vbCrLf & "Change the maximum temperature input to less than 750.0°F (398.88°C)", MsgBoxStyle.Critical, "Temperature Input Error")
             Else
                 SizeMeters()

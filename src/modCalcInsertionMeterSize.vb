@@ -70,10 +70,10 @@ Module modCalcInsertionMeterSize
 		"FROM pipeschedule " & _
 		"WHERE "
 		'---
-		pipeUpperBound = pipeDiameter * 1.25
+		pipeUpperBound = pipeDiameter * LARGEST_INSERTION
 		strSQL = strSQL & "(diameter < " & pipeUpperBound.ToString("00000.0###", numberFormat) & ") AND "
 		'---
-		pipeLowerBound = pipeDiameter * 0.5
+		pipeLowerBound = pipeDiameter * SMALLEST_INSERTION
 		strSQL = strSQL & "(diameter > " & pipeLowerBound.ToString("00000.0###", numberFormat) & ") AND "
 		'---
 		strSQL = strSQL & "(diameter > " & CDbl(1.939).ToString("00000.0###", numberFormat) & ") AND "
@@ -120,7 +120,7 @@ Module modCalcInsertionMeterSize
 			
 			'Calculated values are different and hence must be assigned here
 			'----(inches, if10 not resulting mm)
-			oSizedMeter.cMeterM23.MeterInsideArea = 3.141592502593994 * (oSizedMeter.cMeterM23.MeterInsideDiameter / 2) ^ 2
+			oSizedMeter.cMeterM23.MeterInsideArea = CONST_PI * (oSizedMeter.cMeterM23.MeterInsideDiameter / 2) ^ 2
 			' Area is pi*(d/2)^2 in square inches and is tagged "in". For example, 4.026 in gives
 			' about 12.73.
 			oSizedMeter.cMeterM23.MeterInsideAreaUnit = "in"
@@ -187,13 +187,13 @@ Module modCalcInsertionMeterSize
 		"FROM pipesdin " & _
 		"WHERE "
 		'---
-		pipeUpperBound = pipeDiameter * 1.25
+		pipeUpperBound = pipeDiameter * LARGEST_INSERTION
 		strSQL = strSQL & "(insidedia < " & pipeUpperBound.ToString("0000.0###", numberFormat) & ") AND "
 		'---
-		pipeLowerBound = pipeDiameter * 0.5
+		pipeLowerBound = pipeDiameter * SMALLEST_INSERTION
 		strSQL = strSQL & "(insidedia > " & pipeLowerBound.ToString("0000.0###", numberFormat) & ") AND "
 		'---
-		strSQL = strSQL & "(insidedia > " & CDbl(51).ToString("0000.0###", numberFormat) & ")"
+		strSQL = strSQL & "(insidedia > " & METRIC_TWO_INCH.ToString("0000.0###", numberFormat) & ")"
 		
 		'-----------------
 		'Get data
@@ -227,7 +227,7 @@ Module modCalcInsertionMeterSize
 			
 			'Calculated values are different and hence must be assigned here
 			'----(mm, ie. if10 is resulting in inches)
-			cSizedMeter.cMeterM23.MeterInsideArea = 3.141592502593994 * (cSizedMeter.cMeterM23.MeterInsideDiameter / 2) ^ 2
+			cSizedMeter.cMeterM23.MeterInsideArea = CONST_PI * (cSizedMeter.cMeterM23.MeterInsideDiameter / 2) ^ 2
 			' Area is in square mm and is tagged "mm". For example, 100 mm gives about 7853.98.
 			cSizedMeter.cMeterM23.MeterInsideAreaUnit = "mm"
 			
@@ -273,7 +273,7 @@ Module modCalcInsertionMeterSize
 		cSizedMeter.cMeterM23.MeterSizeName = CStr(Format(cApplication.cPipeData.PipeInsideDiameter, cDefaults.LengthDisplayDigitsFormat.ToString)) & cApplication.cPipeData.ApplicationPipeUnits
 		cSizedMeter.cMeterM23.MeterInsideDiameter = CDbl(cApplication.cPipeData.PipeInsideDiameter)
 		cSizedMeter.cMeterM23.MeterInsideDiameterUnit = cApplication.cPipeData.ApplicationPipeUnits
-		cSizedMeter.cMeterM23.MeterInsideArea = 3.141592502593994 * (cSizedMeter.cMeterM23.MeterInsideDiameter / 2) ^ 2
+		cSizedMeter.cMeterM23.MeterInsideArea = CONST_PI * (cSizedMeter.cMeterM23.MeterInsideDiameter / 2) ^ 2
 		cSizedMeter.cMeterM23.MeterInsideAreaUnit = cApplication.cPipeData.ApplicationPipeUnits
 		
 		'Save the pipe schedule to a collection

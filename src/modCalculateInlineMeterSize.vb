@@ -45,12 +45,12 @@ Module modCalculateInlineMeterSize
 		"FROM inline " & _
 		"WHERE "
 		'---
-		pipeLowerBound = pipeDiameter * 0.5
+		pipeLowerBound = pipeDiameter * SMALLEST_INLINE
 		' The en-US format forces a '.' decimal separator, so the SQL literal parses under any
 		' user culture. For a 4 in pipe the bounds are written as 00002.0 and 00007.0.
 		strSQL = strSQL & "(insidedia > " & pipeLowerBound.ToString("00000.0###", numberFormat) & ") AND "
 		'---
-		pipeUpperBound = pipeDiameter * 1.75
+		pipeUpperBound = pipeDiameter * LARGEST_INLINE
 		strSQL = strSQL & "(insidedia < " & pipeUpperBound.ToString("00000.0###", numberFormat) & ")"
 		
 		'-----------------

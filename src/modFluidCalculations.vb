@@ -14,7 +14,7 @@ Module modFluidCalculations
         dblVolumetricFlowRate = ConvertFlowRateTo("ft^3/sec", ProcessConditions, cApplication)
 
         'Calculate Pipe Cross Sectional Area
-        dblPipeArea = 3.141592502593994 * (ConvertPipeID_To("ft", PipeData) / 2) ^ 2
+        dblPipeArea = CONST_PI * (ConvertPipeID_To("ft", PipeData) / 2) ^ 2
         PipeData.PipeAreaValue = dblPipeArea
         PipeData.PipeAreaUnits = "ft^2"
         'Calculate Velocity
@@ -62,7 +62,7 @@ Module modFluidCalculations
         ' Any other fluid type, unrecognised ones included, falls through to the gas limits below.
         If cApplication.ApplicationFluidType = "Liquid" Or cApplication.ApplicationFluidType = "Water" Or _
             cApplication.ApplicationFluidType = "Other Liquid" Then
-            If dblVelValue > 30 Then
+            If dblVelValue > MAX_LIQUID_VEL Then
                 strAnswer = "Velocity High"
                 cMeters.ApplicationSuitability = False
             ElseIf dblVelValue < 1 Then
@@ -73,9 +73,9 @@ Module modFluidCalculations
         Else
             ' And binds tighter than Or, so the limit is 300 ft/sec, 250 at ID 0.958 in or less,
             ' and 175 at 0.547 in or less.
-            fAttribute = dblVelValue > 300 Or ConvertPipeID_To("in", SensorHead) <= 1.51 And dblVelValue > 300 Or _
-                        ConvertPipeID_To("in", SensorHead) <= 0.958 And dblVelValue > 250 Or ConvertPipeID_To("in", SensorHead) <= 0.743 And _
-                        dblVelValue > 250 Or ConvertPipeID_To("in", SensorHead) <= 0.547 And dblVelValue > 175
+            fAttribute = dblVelValue > MAX_GAS_VEL Or ConvertPipeID_To("in", SensorHead) <= 1.51 And dblVelValue > MAX_1_5_GAS_VEL Or _
+                        ConvertPipeID_To("in", SensorHead) <= 0.958 And dblVelValue > MAX_1_GAS_VEL Or ConvertPipeID_To("in", SensorHead) <= 0.743 And _
+                        dblVelValue > MAX_3_4_GAS_VEL Or ConvertPipeID_To("in", SensorHead) <= 0.547 And dblVelValue > MAX_1_2_GAS_VEL
             If fAttribute Then
                 strAnswer = "Velocity High"
                 cMeters.ApplicationSuitability = False

@@ -37,7 +37,7 @@ Module modMeterSizing
         ' cLocalPipeData.
         MinMeasuredVelocity(cLocalPipeData, cMeters)
 
-        cLocalPipeData.PipeAreaValue = 3.141592502593994 * ((cLocalPipeData.PipeInsideDiameter / 2) ^ 2)
+        cLocalPipeData.PipeAreaValue = CONST_PI * ((cLocalPipeData.PipeInsideDiameter / 2) ^ 2)
         cLocalPipeData.PipeAreaUnits = cLocalPipeData.ApplicationPipeUnits
 
         ' The conversion below receives the minimum-condition density and viscosity along with the
@@ -95,7 +95,7 @@ Module modMeterSizing
                 ' 1.095 inches.
                 MinMeasuredVel = CalcVelocityFromRe(MinMeasuredVel, ConvertPipeID_To("in", cData), cApplication.cProcessCondMin)
             Else
-                MinMeasuredVel = CalcVelocityFromRe(MinMeasuredVel, 1.095, cApplication.cProcessCondMin)
+                MinMeasuredVel = CalcVelocityFromRe(MinMeasuredVel, INSERTION_ID, cApplication.cProcessCondMin)
             End If
 
             ' Only these three strings count as liquid. Any other fluid type, including an empty
@@ -141,35 +141,35 @@ Module modMeterSizing
         If cMeters.MeterType = "MODEL_M22" Then
             MeterID = cLocalPipeData.PipeInsideDiameter
         Else
-            MeterID = 1.095
+            MeterID = INSERTION_ID
         End If
 
         ' These are velocity caps in ft/sec, 30 for liquids and 300 for gases, and they multiply
         ' the meter area below.
         If cApplication.ApplicationFluidType = "Liquid" Or cApplication.ApplicationFluidType = "Water" Or cApplication.ApplicationFluidType = "Other Liquid" Then
-            If (MaxFlow > 30) Or cMeters.MeterType.ToString = "MODEL_M23" Then
-                MaxFlow = 30
+            If (MaxFlow > MAX_LIQUID_VEL) Or cMeters.MeterType.ToString = "MODEL_M23" Then
+                MaxFlow = MAX_LIQUID_VEL
             End If
         Else
-            If (MaxFlow > 300) Or cMeters.MeterType = "MODEL_M23" Then
-                MaxFlow = 300
+            If (MaxFlow > MAX_GAS_VEL) Or cMeters.MeterType = "MODEL_M23" Then
+                MaxFlow = MAX_GAS_VEL
             End If
             ' The checks run from the largest bore to the smallest, so the smallest matching bound
             ' wins. A bore of 0.958 in or less gives 250, and 0.547 in or less gives 175.
             ' Insertion meters use 1.095 and so keep 300.
             If MeterID <= 0.958 Then
-                MaxFlow = 250
+                MaxFlow = MAX_1_GAS_VEL
             End If
             If MeterID <= 0.743 Then
-                MaxFlow = 250
+                MaxFlow = MAX_3_4_GAS_VEL
             End If
             If MeterID <= 0.547 Then
-                MaxFlow = 175
+                MaxFlow = MAX_1_2_GAS_VEL
             End If
             
         End If
 
-        cLocalPipeData.PipeAreaValue = 3.141592502593994 * ((cLocalPipeData.PipeInsideDiameter / 2) ^ 2)
+        cLocalPipeData.PipeAreaValue = CONST_PI * ((cLocalPipeData.PipeInsideDiameter / 2) ^ 2)
         cLocalPipeData.PipeAreaUnits = cLocalPipeData.ApplicationPipeUnits
 
         cDataFromInput.DensityValue = cApplication.cProcessCondMax.DensityValue
@@ -215,11 +215,11 @@ Module modMeterSizing
             cLocalPipeData.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
             ' The insertion model is checked against a fixed 1.095 inch bore rather than the meter
             ' diameter.
-            cDataFromInput_ID_Check.PipeInsideDiameter = 1.095
+            cDataFromInput_ID_Check.PipeInsideDiameter = INSERTION_ID
             cDataFromInput_ID_Check.ApplicationPipeUnits = "in"
         End If
 
-        cLocalPipeData.PipeAreaValue = 3.141592502593994 * ((ConvertPipeID_To("in", cLocalPipeData) / 2) ^ 2)
+        cLocalPipeData.PipeAreaValue = CONST_PI * ((ConvertPipeID_To("in", cLocalPipeData) / 2) ^ 2)
         cLocalPipeData.PipeAreaUnits = "in"
 
         ' An area above 25 square inches means a bore above about 5.64 inches (2 × sqrt(25/π)).
@@ -263,7 +263,7 @@ Module modMeterSizing
             Else
                 cLocalPipeData.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
                 cLocalPipeData.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-                cDataFromInput_ID_Check.PipeInsideDiameter = 1.095
+                cDataFromInput_ID_Check.PipeInsideDiameter = INSERTION_ID
                 cDataFromInput_ID_Check.ApplicationPipeUnits = "in"
             End If
 
@@ -327,7 +327,7 @@ Module modMeterSizing
         Else
             cLocalPipeData.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             cLocalPipeData.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            cDataFromInput_ID_Check.PipeInsideDiameter = 1.095
+            cDataFromInput_ID_Check.PipeInsideDiameter = INSERTION_ID
             cDataFromInput_ID_Check.ApplicationPipeUnits = "in"
         End If
         cDataFromInput_ID_Check.PipeVelocityValue = FluidCalculation_Velocity(cLocalPipeData, cApplication.cProcessCondMax)
@@ -351,7 +351,7 @@ Module modMeterSizing
         Else
             cLocalPipeData.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             cLocalPipeData.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            cDataFromInput_ID_Check.PipeInsideDiameter = 1.095
+            cDataFromInput_ID_Check.PipeInsideDiameter = INSERTION_ID
             cDataFromInput_ID_Check.ApplicationPipeUnits = "in"
         End If
 
@@ -381,7 +381,7 @@ Module modMeterSizing
         Else
             cLocalPipeData.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             cLocalPipeData.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            cDataFromInput_ID_Check.PipeInsideDiameter = 1.095
+            cDataFromInput_ID_Check.PipeInsideDiameter = INSERTION_ID
             cDataFromInput_ID_Check.ApplicationPipeUnits = "in"
         End If
 
@@ -405,7 +405,7 @@ Module modMeterSizing
         Else
             cLocalPipeData.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             cLocalPipeData.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            cDataFromInput_ID_Check.PipeInsideDiameter = 1.095
+            cDataFromInput_ID_Check.PipeInsideDiameter = INSERTION_ID
             cDataFromInput_ID_Check.ApplicationPipeUnits = "in"
         End If
 
@@ -436,7 +436,7 @@ Module modMeterSizing
         Else
             cLocalPipeData.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             cLocalPipeData.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            cDataRange.PipeInsideDiameter = 1.095
+            cDataRange.PipeInsideDiameter = INSERTION_ID
             cDataRange.ApplicationPipeUnits = "in"
         End If
 
@@ -454,22 +454,22 @@ Module modMeterSizing
         cMaxVelocityData.PipeVelocityUnit = "ft/sec"
 
         If cApplication.ApplicationFluidType = "Liquid" Or cApplication.ApplicationFluidType = "Water" Or cApplication.ApplicationFluidType = "Other Liquid" Then
-            maxVelLimit = 30
+            maxVelLimit = MAX_LIQUID_VEL
         Else
-            maxVelLimit = 300
+            maxVelLimit = MAX_GAS_VEL
             ' Each smaller bore check overrides the one before it, down to 175 ft/sec for 0.547
             ' inch or less.
             If (ConvertPipeID_To("in", cDataRange) <= 1.51) Then
-                maxVelLimit = 300
+                maxVelLimit = MAX_1_5_GAS_VEL
             End If
             If ConvertPipeID_To("in", cDataRange) <= 0.958 Then
-                maxVelLimit = 250
+                maxVelLimit = MAX_1_GAS_VEL
             End If
             If ConvertPipeID_To("in", cDataRange) <= 0.743 Then
-                maxVelLimit = 250
+                maxVelLimit = MAX_3_4_GAS_VEL
             End If
             If ConvertPipeID_To("in", cDataRange) <= 0.547 Then
-                maxVelLimit = 175
+                maxVelLimit = MAX_1_2_GAS_VEL
             End If
         End If
 
