@@ -67,7 +67,7 @@ Partial Public Class frmApplication
                         ' The derived saturation temperature overwrites whatever was typed in the
                         ' temperature box, using the selected temperature unit and the display
                         ' digits.
-                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text.ToString, cApplication.cProcessCondMin)
+                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text, cApplication.cProcessCondMin)
                         txtTemperatureMin.Text = Format(iOriginalUnit, cDefaults.TemperatureDisplayDigitsFormat.ToString)
                     Else
                         'reset flag
@@ -96,7 +96,7 @@ Partial Public Class frmApplication
                         lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         ' The derived nominal temperature replaces the typed value in the same way
                         ' as for the minimum row.
-                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text.ToString, cApplication.cProcessCondNom)
+                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text, cApplication.cProcessCondNom)
                         txtTemperatureNom.Text = Format(iOriginalUnit, cDefaults.TemperatureDisplayDigitsFormat.ToString)
                     Else
                         'reset flag
@@ -120,7 +120,7 @@ Partial Public Class frmApplication
                         lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text.ToString, cApplication.cProcessCondMax)
+                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text, cApplication.cProcessCondMax)
                         txtTemperatureMax.Text = Format(iOriginalUnit, cDefaults.TemperatureDisplayDigitsFormat.ToString)
                     Else
                         'reset flag
@@ -152,7 +152,7 @@ Partial Public Class frmApplication
                         lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         ' The pressure key joins the pressure unit and the absolute/gauge choice
                         ' with a hyphen, so the written-back value follows both selections.
-                        iOriginalUnit = ConvertPressureTo(cboPressureUnit.Text.ToString & "-" & cboAbsoluteGuage.Text, cApplication.cProcessCondMin)
+                        iOriginalUnit = ConvertPressureTo(cboPressureUnit.Text & "-" & cboAbsoluteGuage.Text, cApplication.cProcessCondMin)
                         ' The derived pressure overwrites whatever was typed in the pressure box,
                         ' formatted with the pressure display digits.
                         txtPressureMin.Text = Format(iOriginalUnit, cDefaults.PressureDisplayDigitsFormat.ToString)
@@ -180,7 +180,7 @@ Partial Public Class frmApplication
                         lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         ' The nominal pressure box is overwritten with the derived value, in the
                         ' same unit key as the minimum row.
-                        iOriginalUnit = ConvertPressureTo(cboPressureUnit.Text.ToString & "-" & cboAbsoluteGuage.Text, cApplication.cProcessCondNom)
+                        iOriginalUnit = ConvertPressureTo(cboPressureUnit.Text & "-" & cboAbsoluteGuage.Text, cApplication.cProcessCondNom)
                         txtPressureNom.Text = Format(iOriginalUnit, cDefaults.PressureDisplayDigitsFormat.ToString)
                     Else
                         'reset flag
@@ -205,7 +205,7 @@ Partial Public Class frmApplication
                         iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         ' The maximum pressure box is overwritten with the derived value as well.
-                        iOriginalUnit = ConvertPressureTo(cboPressureUnit.Text.ToString & "-" & cboAbsoluteGuage.Text, cApplication.cProcessCondMax)
+                        iOriginalUnit = ConvertPressureTo(cboPressureUnit.Text & "-" & cboAbsoluteGuage.Text, cApplication.cProcessCondMax)
                         txtPressureMax.Text = Format(iOriginalUnit, cDefaults.PressureDisplayDigitsFormat.ToString)
                     Else
                         'reset flag
@@ -232,7 +232,7 @@ Partial Public Class frmApplication
                         ' for saturated steam above.
                         TestApplicationInfo.ApplicationFluid = "Saturated Pressure"
                         CalcSteamTempFromPressure(TestApplicationInfo.cProcessCondMin)
-                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text.ToString, TestApplicationInfo.cProcessCondMin)
+                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text, TestApplicationInfo.cProcessCondMin)
                         ' The saturation temperature is rounded to the display format before the
                         ' comparison, so the test uses the value the user would see. With a "0.0"
                         ' format, 179.886 becomes 179.9: an entry of 179.9 passes and 179.8 is
@@ -286,7 +286,7 @@ Partial Public Class frmApplication
                         'test for saturated temp above superheated temp
                         TestApplicationInfo.ApplicationFluid = "Saturated Pressure"
                         CalcSteamTempFromPressure(TestApplicationInfo.cProcessCondNom)
-                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text.ToString, TestApplicationInfo.cProcessCondNom)
+                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text, TestApplicationInfo.cProcessCondNom)
                         ' Rounded to the display digits before comparing, exactly as in the
                         ' minimum row.
                         iOriginalUnit = CDbl(Format(iOriginalUnit, cDefaults.TemperatureDisplayDigitsFormat.ToString))
@@ -325,7 +325,7 @@ Partial Public Class frmApplication
                         modGlobals.cApplication.CopyValues(TestApplicationInfo)
                         TestApplicationInfo.ApplicationFluid = "Saturated Pressure"
                         CalcSteamTempFromPressure(TestApplicationInfo.cProcessCondMax)
-                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text.ToString, TestApplicationInfo.cProcessCondMax)
+                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text, TestApplicationInfo.cProcessCondMax)
                         ' Rounded to the display digits before comparing, exactly as in the other
                         ' rows.
                         iOriginalUnit = CDbl(Format(iOriginalUnit, cDefaults.TemperatureDisplayDigitsFormat.ToString))

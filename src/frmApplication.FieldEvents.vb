@@ -347,7 +347,7 @@ Partial Public Class frmApplication
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         ' An empty nominal starts from the minimum's text. SelectAll follows, so the user can
         ' overwrite it in one step.
-        If Trim(txtTemperatureNom.Text.ToString) = "" Then txtTemperatureNom.Text = txtTemperatureMin.Text.ToString
+        If Trim(txtTemperatureNom.Text) = "" Then txtTemperatureNom.Text = txtTemperatureMin.Text
         txtTemperatureNom.SelectAll()
         ToolBar1.Buttons(8).Enabled = True
         ToolBar1.Buttons(9).Enabled = True
@@ -362,7 +362,7 @@ Partial Public Class frmApplication
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         ' An empty maximum starts from the nominal's text, which may itself have been copied from
         ' the minimum.
-        If Trim(txtTemperatureMax.Text.ToString) = "" Then txtTemperatureMax.Text = txtTemperatureNom.Text.ToString
+        If Trim(txtTemperatureMax.Text) = "" Then txtTemperatureMax.Text = txtTemperatureNom.Text
         txtTemperatureMax.SelectAll()
         ToolBar1.Buttons(8).Enabled = True
         ToolBar1.Buttons(9).Enabled = True
@@ -399,7 +399,7 @@ Partial Public Class frmApplication
         sbStatus.Panels(0).Text = "Enter the nominal pressure"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         ' An empty nominal pressure starts from the minimum pressure's text.
-        If Trim(txtPressureNom.Text.ToString) = "" Then txtPressureNom.Text = txtPressureMin.Text.ToString
+        If Trim(txtPressureNom.Text) = "" Then txtPressureNom.Text = txtPressureMin.Text
         txtPressureNom.SelectAll()
         ToolBar1.Buttons(8).Enabled = True
         ToolBar1.Buttons(9).Enabled = True
@@ -415,7 +415,7 @@ Partial Public Class frmApplication
         ' The value is prefilled before SelectAll, so the copied value is selected and typing
         ' replaces it. Assigning Text raises txtPressureMax_TextChanged, which marks the
         ' application as changed.
-        If Trim(txtPressureMax.Text.ToString) = "" Then txtPressureMax.Text = txtPressureNom.Text.ToString
+        If Trim(txtPressureMax.Text) = "" Then txtPressureMax.Text = txtPressureNom.Text
         txtPressureMax.SelectAll()
         ToolBar1.Buttons(8).Enabled = True
         ToolBar1.Buttons(9).Enabled = True

@@ -278,7 +278,7 @@ Partial Public Class frmApplication
         ' Any failure while storing the name is ignored. The text box keeps its value, but
         ' cApplication is not updated.
         Try
-            cApplication.ApplicationName = txtApplicationName.Text.ToString
+            cApplication.ApplicationName = txtApplicationName.Text
         Catch
         End Try
 
@@ -301,7 +301,7 @@ Partial Public Class frmApplication
                 For Each SpecifiedMeter In colSpecifiedMeters ' the Specified Meter Collection
                     If SpecifiedMeter.PrintInfo = False Then
                         SaveMeterForEmail()
-                        SendEmail(frmEmailMessage.txtEmailMessage.Text.ToString, frmEmailMessage.txtSenderEmail.Text.ToString, frmEmailMessage.txtEmailTo.Text.ToString)
+                        SendEmail(frmEmailMessage.txtEmailMessage.Text, frmEmailMessage.txtSenderEmail.Text, frmEmailMessage.txtEmailTo.Text)
                         SpecifiedMeter = Nothing
                         frmEmailMessage.Dispose()
                         Exit Sub

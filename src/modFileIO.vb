@@ -529,7 +529,7 @@ Module modFileIO
                     'this writes the meter data to disk
                     SaveMeterForEmail()
                     'this sends the email containing this meter data
-                    SendEmail(frmEmail.txtEmailMessage.Text.ToString, frmEmail.txtSenderEmail.Text.ToString, frmEmail.txtEmailTo.Text.ToString)
+                    SendEmail(frmEmail.txtEmailMessage.Text, frmEmail.txtSenderEmail.Text, frmEmail.txtEmailTo.Text)
                     cSpecMeter = Nothing
                     frmEmail.Dispose()
                     Exit Sub

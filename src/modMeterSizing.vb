@@ -25,7 +25,7 @@ Module modMeterSizing
         Dim MinFlow As Double
 
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             cLocalPipeData.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             cLocalPipeData.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
         Else
@@ -130,7 +130,7 @@ Module modMeterSizing
 
         MaxFlow = 15000000
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             cLocalPipeData.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             cLocalPipeData.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
         Else
@@ -147,7 +147,7 @@ Module modMeterSizing
         ' These are velocity caps in ft/sec, 30 for liquids and 300 for gases, and they multiply
         ' the meter area below.
         If cApplication.ApplicationFluidType = "Liquid" Or cApplication.ApplicationFluidType = "Water" Or cApplication.ApplicationFluidType = "Other Liquid" Then
-            If (MaxFlow > MAX_LIQUID_VEL) Or cMeters.MeterType.ToString = "MODEL_M23" Then
+            If (MaxFlow > MAX_LIQUID_VEL) Or cMeters.MeterType = "MODEL_M23" Then
                 MaxFlow = MAX_LIQUID_VEL
             End If
         Else
@@ -203,7 +203,7 @@ Module modMeterSizing
         Dim cDataFromInput_ID_Check As New clsPipeData
         Dim d_P As Double
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             cLocalPipeData.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             cLocalPipeData.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             ' For the in-line model both names point to one object, so the velocity written to
@@ -256,7 +256,7 @@ Module modMeterSizing
         Dim rey As Double
 
         With cMeters
-            If cMeters.MeterType.ToString = "MODEL_M22" Then
+            If cMeters.MeterType = "MODEL_M22" Then
                 cLocalPipeData.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
                 cLocalPipeData.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
                 cDataFromInput_ID_Check = cLocalPipeData
@@ -320,7 +320,7 @@ Module modMeterSizing
         Dim cDataFromInput_ID_Check As New clsPipeData
         Dim ReynoldsNum As Double
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             cLocalPipeData.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             cLocalPipeData.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             cDataFromInput_ID_Check = cLocalPipeData
@@ -344,7 +344,7 @@ Module modMeterSizing
         Dim cLocalPipeData As New clsPipeData
         Dim cDataFromInput_ID_Check As New clsPipeData
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             cLocalPipeData.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             cLocalPipeData.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             cDataFromInput_ID_Check = cLocalPipeData
@@ -374,7 +374,7 @@ Module modMeterSizing
         Dim cLocalPipeData As New clsPipeData
         Dim cDataFromInput_ID_Check As New clsPipeData
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             cLocalPipeData.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             cLocalPipeData.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             cDataFromInput_ID_Check = cLocalPipeData
@@ -398,7 +398,7 @@ Module modMeterSizing
         Dim cLocalPipeData As New clsPipeData
         Dim cDataFromInput_ID_Check As New clsPipeData
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             cLocalPipeData.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             cLocalPipeData.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             cDataFromInput_ID_Check = cLocalPipeData
@@ -429,7 +429,7 @@ Module modMeterSizing
         cMinVelocityData = New clsPipeData
         cMaxVelocityData = New clsPipeData
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             cLocalPipeData.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             cLocalPipeData.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             cDataRange = cLocalPipeData
