@@ -1,8 +1,8 @@
-Imports VortexSizer.modConversions
+Imports VortexSizer.modConversion
 Imports VortexSizer.modEmflow
 Imports VortexSizer.modGlobals
 Imports VortexSizer.modMain
-Imports VortexSizer.modSizing
+Imports VortexSizer.modMeterSizing
 Imports VortexSizer.modFileIO
 Imports System.Windows.Forms.PaintEventArgs
 Imports VortexSizer.modSetup
