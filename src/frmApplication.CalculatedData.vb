@@ -18,7 +18,7 @@ Partial Public Class frmApplication
 
         ' Holds each converted value in turn just before it is formatted. It is reused for
         ' density, viscosity, velocity and the derived temperature or pressure.
-        Dim iOriginalUnit As Double
+        Dim dDisplayValue As Double
         Dim sFluid, sFluidType, sFluidType2 As String
 
         ' Steam is split by the steam mode in cboFluid because each mode needs a different set of
@@ -51,24 +51,24 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMin)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         ' Results are shown in the output units from cDefaults. The derived
                         ' temperature below uses the unit chosen in cboTemperatureUnits instead,
                         ' because it fills an input box.
-                        lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblDensityMin.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
+                        lblViscosityMin.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         ' ConvertVelocityTo gets only cPipeData, which FluidCalculation_Velocity
                         ' has just updated for this row. The velocity must be shown here, before
                         ' the next row's velocity call replaces it. The unit key joins the length
                         ' and time units with a slash.
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMin.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         ' The derived saturation temperature overwrites whatever was typed in the
                         ' temperature box, using the selected temperature unit and the display
                         ' digits.
-                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text, cApplication.cProcessCondMin)
-                        txtTemperatureMin.Text = Format(iOriginalUnit, cDefaults.TemperatureDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertTemperatureTo(cboTemperatureUnits.Text, cApplication.cProcessCondMin)
+                        txtTemperatureMin.Text = Format(dDisplayValue, cDefaults.TemperatureDisplayDigitsFormat.ToString)
                     Else
                         'reset flag
                         bProcessOK = False
@@ -88,16 +88,16 @@ Partial Public Class frmApplication
                         'velocities
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondNom)
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
-                        lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
+                        lblDensityNom.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
+                        lblViscosityNom.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityNom.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         ' The derived nominal temperature replaces the typed value in the same way
                         ' as for the minimum row.
-                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text, cApplication.cProcessCondNom)
-                        txtTemperatureNom.Text = Format(iOriginalUnit, cDefaults.TemperatureDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertTemperatureTo(cboTemperatureUnits.Text, cApplication.cProcessCondNom)
+                        txtTemperatureNom.Text = Format(dDisplayValue, cDefaults.TemperatureDisplayDigitsFormat.ToString)
                     Else
                         'reset flag
                         bProcessOK = False
@@ -114,14 +114,14 @@ Partial Public Class frmApplication
                         'velocities
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMax)
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
-                        lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text, cApplication.cProcessCondMax)
-                        txtTemperatureMax.Text = Format(iOriginalUnit, cDefaults.TemperatureDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
+                        lblDensityMax.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
+                        lblViscosityMax.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMax.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertTemperatureTo(cboTemperatureUnits.Text, cApplication.cProcessCondMax)
+                        txtTemperatureMax.Text = Format(dDisplayValue, cDefaults.TemperatureDisplayDigitsFormat.ToString)
                     Else
                         'reset flag
                         bProcessOK = False
@@ -144,18 +144,18 @@ Partial Public Class frmApplication
                         'velocities
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMin)
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
-                        lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
+                        lblDensityMin.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
+                        lblViscosityMin.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMin.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         ' The pressure key joins the pressure unit and the absolute/gauge choice
                         ' with a hyphen, so the written-back value follows both selections.
-                        iOriginalUnit = ConvertPressureTo(cboPressureUnit.Text & "-" & cboAbsoluteGuage.Text, cApplication.cProcessCondMin)
+                        dDisplayValue = ConvertPressureTo(cboPressureUnit.Text & "-" & cboAbsoluteGuage.Text, cApplication.cProcessCondMin)
                         ' The derived pressure overwrites whatever was typed in the pressure box,
                         ' formatted with the pressure display digits.
-                        txtPressureMin.Text = Format(iOriginalUnit, cDefaults.PressureDisplayDigitsFormat.ToString)
+                        txtPressureMin.Text = Format(dDisplayValue, cDefaults.PressureDisplayDigitsFormat.ToString)
                     Else
                         'reset flag
                         bProcessOK = False
@@ -172,16 +172,16 @@ Partial Public Class frmApplication
                         'velocities
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondNom)
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
-                        lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
+                        lblDensityNom.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
+                        lblViscosityNom.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityNom.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         ' The nominal pressure box is overwritten with the derived value, in the
                         ' same unit key as the minimum row.
-                        iOriginalUnit = ConvertPressureTo(cboPressureUnit.Text & "-" & cboAbsoluteGuage.Text, cApplication.cProcessCondNom)
-                        txtPressureNom.Text = Format(iOriginalUnit, cDefaults.PressureDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertPressureTo(cboPressureUnit.Text & "-" & cboAbsoluteGuage.Text, cApplication.cProcessCondNom)
+                        txtPressureNom.Text = Format(dDisplayValue, cDefaults.PressureDisplayDigitsFormat.ToString)
                     Else
                         'reset flag
                         bProcessOK = False
@@ -198,15 +198,15 @@ Partial Public Class frmApplication
                         'velocities
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMax)
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
-                        lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
+                        lblDensityMax.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
+                        lblViscosityMax.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMax.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         ' The maximum pressure box is overwritten with the derived value as well.
-                        iOriginalUnit = ConvertPressureTo(cboPressureUnit.Text & "-" & cboAbsoluteGuage.Text, cApplication.cProcessCondMax)
-                        txtPressureMax.Text = Format(iOriginalUnit, cDefaults.PressureDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertPressureTo(cboPressureUnit.Text & "-" & cboAbsoluteGuage.Text, cApplication.cProcessCondMax)
+                        txtPressureMax.Text = Format(dDisplayValue, cDefaults.PressureDisplayDigitsFormat.ToString)
                     Else
                         'reset flag
                         bProcessOK = False
@@ -232,17 +232,17 @@ Partial Public Class frmApplication
                         ' for saturated steam above.
                         TestApplicationInfo.ApplicationFluid = "Saturated Pressure"
                         CalcSteamTempFromPressure(TestApplicationInfo.cProcessCondMin)
-                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text, TestApplicationInfo.cProcessCondMin)
+                        dDisplayValue = ConvertTemperatureTo(cboTemperatureUnits.Text, TestApplicationInfo.cProcessCondMin)
                         ' The saturation temperature is rounded to the display format before the
                         ' comparison, so the test uses the value the user would see. With a "0.0"
                         ' format, 179.886 becomes 179.9: an entry of 179.9 passes and 179.8 is
                         ' replaced. Format and CDbl both use the current culture.
-                        iOriginalUnit = CDbl(Format(iOriginalUnit, cDefaults.TemperatureDisplayDigitsFormat.ToString))
+                        dDisplayValue = CDbl(Format(dDisplayValue, cDefaults.TemperatureDisplayDigitsFormat.ToString))
                         ' The comparison is strict, so an entry equal to the rounded saturation
                         ' temperature is accepted.
-                        If cApplication.cProcessCondMin.TemperatureValue < iOriginalUnit Then
+                        If cApplication.cProcessCondMin.TemperatureValue < dDisplayValue Then
                             'tell user correct problem
-                            txtTemperatureMin.Text = Format(iOriginalUnit, cDefaults.TemperatureDisplayDigitsFormat.ToString)
+                            txtTemperatureMin.Text = Format(dDisplayValue, cDefaults.TemperatureDisplayDigitsFormat.ToString)
                             ' MsgBox is modal, so the calculation waits here until the user closes
                             ' the message. The text box already shows the corrected value by then.
                             MsgBox("Process Minimum Temperature Too Low." & vbCrLf & "Corrected temperature entered.", MsgBoxStyle.Critical, "Value Error")
@@ -262,14 +262,14 @@ Partial Public Class frmApplication
                         'velocities
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMin)
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         ' Superheated rows write back neither temperature nor pressure, since both
                         ' are user inputs. Only the density, viscosity and velocity labels change.
-                        lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        lblDensityMin.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
+                        lblViscosityMin.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMin.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Else
                         'reset flag
                         bProcessOK = False
@@ -286,13 +286,13 @@ Partial Public Class frmApplication
                         'test for saturated temp above superheated temp
                         TestApplicationInfo.ApplicationFluid = "Saturated Pressure"
                         CalcSteamTempFromPressure(TestApplicationInfo.cProcessCondNom)
-                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text, TestApplicationInfo.cProcessCondNom)
+                        dDisplayValue = ConvertTemperatureTo(cboTemperatureUnits.Text, TestApplicationInfo.cProcessCondNom)
                         ' Rounded to the display digits before comparing, exactly as in the
                         ' minimum row.
-                        iOriginalUnit = CDbl(Format(iOriginalUnit, cDefaults.TemperatureDisplayDigitsFormat.ToString))
-                        If cApplication.cProcessCondNom.TemperatureValue < iOriginalUnit Then
+                        dDisplayValue = CDbl(Format(dDisplayValue, cDefaults.TemperatureDisplayDigitsFormat.ToString))
+                        If cApplication.cProcessCondNom.TemperatureValue < dDisplayValue Then
                             'tell user correct problem
-                            txtTemperatureNom.Text = Format(iOriginalUnit, cDefaults.TemperatureDisplayDigitsFormat.ToString)
+                            txtTemperatureNom.Text = Format(dDisplayValue, cDefaults.TemperatureDisplayDigitsFormat.ToString)
                             MsgBox("Process Nominal Temperature Too Low." & vbCrLf & "Corrected temperature entered.", MsgBoxStyle.Critical, "Value Error")
                             ' The corrected nominal temperature is stored before its density and
                             ' viscosity calls, so they use it.
@@ -305,12 +305,12 @@ Partial Public Class frmApplication
                         'velocities
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondNom)
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
-                        lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
+                        lblDensityNom.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
+                        lblViscosityNom.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityNom.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Else
                         'reset flag
                         bProcessOK = False
@@ -325,13 +325,13 @@ Partial Public Class frmApplication
                         modGlobals.cApplication.CopyValues(TestApplicationInfo)
                         TestApplicationInfo.ApplicationFluid = "Saturated Pressure"
                         CalcSteamTempFromPressure(TestApplicationInfo.cProcessCondMax)
-                        iOriginalUnit = ConvertTemperatureTo(cboTemperatureUnits.Text, TestApplicationInfo.cProcessCondMax)
+                        dDisplayValue = ConvertTemperatureTo(cboTemperatureUnits.Text, TestApplicationInfo.cProcessCondMax)
                         ' Rounded to the display digits before comparing, exactly as in the other
                         ' rows.
-                        iOriginalUnit = CDbl(Format(iOriginalUnit, cDefaults.TemperatureDisplayDigitsFormat.ToString))
-                        If cApplication.cProcessCondMax.TemperatureValue < iOriginalUnit Then
+                        dDisplayValue = CDbl(Format(dDisplayValue, cDefaults.TemperatureDisplayDigitsFormat.ToString))
+                        If cApplication.cProcessCondMax.TemperatureValue < dDisplayValue Then
                             'tell user correct problem
-                            txtTemperatureMax.Text = Format(iOriginalUnit, cDefaults.TemperatureDisplayDigitsFormat.ToString)
+                            txtTemperatureMax.Text = Format(dDisplayValue, cDefaults.TemperatureDisplayDigitsFormat.ToString)
                             MsgBox("Process Maximum Temperature Too Low." & vbCrLf & "Corrected temperature entered.", MsgBoxStyle.Critical, "Value Error")
                             ' The corrected maximum temperature is stored before its density and
                             ' viscosity calls, so they use it.
@@ -344,12 +344,12 @@ Partial Public Class frmApplication
                         'velocities
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMax)
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
-                        lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
+                        lblDensityMax.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
+                        lblViscosityMax.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMax.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Else
                         'reset flag
                         bProcessOK = False
@@ -384,12 +384,12 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMin)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
-                        lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
+                        lblDensityMin.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
+                        lblViscosityMin.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMin.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                     Case "Other Gas"
                         Call IdealGasCalculation_Density(cApplication.cProcessCondMin)
@@ -399,12 +399,12 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMin)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
-                        lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
+                        lblDensityMin.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
+                        lblViscosityMin.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMin.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                     Case "Liquid"
                         Call LiquidCalculation_Density(cApplication.cProcessCondMin)
@@ -414,12 +414,12 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMin)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
-                        lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
+                        lblDensityMin.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
+                        lblViscosityMin.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMin.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                     Case "Water"
                         Call WaterCalculation_Density(cApplication.cProcessCondMin)
@@ -429,12 +429,12 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMin)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
-                        lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
+                        lblDensityMin.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
+                        lblViscosityMin.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMin.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                     Case "Other Liquid"
                         Call OtherLiquidCalculation_Density(cApplication.cProcessCondMin)
@@ -444,12 +444,12 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMin)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
-                        lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
+                        lblDensityMin.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
+                        lblViscosityMin.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMin.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                     Case "Liquified Gas"
                         Call LiquifiedGasCalculation_Density(cApplication.cProcessCondMin)
@@ -459,12 +459,12 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMin)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
-                        lblDensityMin.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMin.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
+                        lblDensityMin.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
+                        lblViscosityMin.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMin.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                 End Select
             Else
@@ -486,12 +486,12 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondNom)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
-                        lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
+                        lblDensityNom.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
+                        lblViscosityNom.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityNom.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                     Case "Other Gas"
                         Call IdealGasCalculation_Density(cApplication.cProcessCondNom)
@@ -499,12 +499,12 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondNom)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
-                        lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
+                        lblDensityNom.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
+                        lblViscosityNom.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityNom.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                     Case "Liquid"
                         Call LiquidCalculation_Density(cApplication.cProcessCondNom)
@@ -516,12 +516,12 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondNom)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
-                        lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
+                        lblDensityNom.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
+                        lblViscosityNom.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityNom.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                     Case "Water"
                         Call WaterCalculation_Density(cApplication.cProcessCondNom)
@@ -529,12 +529,12 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondNom)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
-                        lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
+                        lblDensityNom.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
+                        lblViscosityNom.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityNom.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                     Case "Other Liquid"
                         Call OtherLiquidCalculation_Density(cApplication.cProcessCondNom)
@@ -542,12 +542,12 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondNom)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
-                        lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
+                        lblDensityNom.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
+                        lblViscosityNom.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityNom.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                     Case "Liquified Gas"
                         Call LiquifiedGasCalculation_Density(cApplication.cProcessCondNom)
@@ -555,12 +555,12 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondNom)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
-                        lblDensityNom.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityNom.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
+                        lblDensityNom.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
+                        lblViscosityNom.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityNom.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                 End Select
             Else
@@ -581,12 +581,12 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMax)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
-                        lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
+                        lblDensityMax.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
+                        lblViscosityMax.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMax.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                     Case "Other Gas"
                         Call IdealGasCalculation_Density(cApplication.cProcessCondMax)
@@ -594,12 +594,12 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMax)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
-                        lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
+                        lblDensityMax.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
+                        lblViscosityMax.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMax.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                     Case "Liquid"
                         Call LiquidCalculation_Density(cApplication.cProcessCondMax)
@@ -611,12 +611,12 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMax)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
-                        lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
+                        lblDensityMax.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
+                        lblViscosityMax.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMax.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                     Case "Water"
                         Call WaterCalculation_Density(cApplication.cProcessCondMax)
@@ -624,24 +624,24 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMax)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
-                        lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
+                        lblDensityMax.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
+                        lblViscosityMax.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMax.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                     Case "Other Liquid"
                         Call OtherLiquidCalculation_Density(cApplication.cProcessCondMax)
                         Call OtherLiquidCalculation_Viscosity(cApplication.cProcessCondMax)
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMax)
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
-                        lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
+                        lblDensityMax.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
+                        lblViscosityMax.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMax.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
                     Case "Liquified Gas"
                         Call LiquifiedGasCalculation_Density(cApplication.cProcessCondMax)
@@ -649,12 +649,12 @@ Partial Public Class frmApplication
                         Call FluidCalculation_Velocity(cApplication.cPipeData, cApplication.cProcessCondMax)
 
                         'prepare display of results
-                        iOriginalUnit = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
-                        lblDensityMax.Text = Format(iOriginalUnit, cDefaults.DensityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = Format(iOriginalUnit, cDefaults.ViscosityDisplayDigitsFormat.ToString)
-                        iOriginalUnit = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
-                        lblPipeVelocityMax.Text = Format(iOriginalUnit, cDefaults.VelocityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
+                        lblDensityMax.Text = Format(dDisplayValue, cDefaults.DensityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
+                        lblViscosityMax.Text = Format(dDisplayValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        dDisplayValue = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
+                        lblPipeVelocityMax.Text = Format(dDisplayValue, cDefaults.VelocityDisplayDigitsFormat.ToString)
                 End Select
             Else
                 'reset flag

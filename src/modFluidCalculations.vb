@@ -53,7 +53,7 @@ Module modFluidCalculations
         Dim dblValue As Double
         Dim dblVelValue As Double
         Dim strAnswer As String = ""
-        Dim fAttribute As Boolean
+        Dim fVelocityHigh As Boolean
 
         'Convert Velocity
         dblVelValue = ConvertVelocityTo("ft/sec", SensorHead)
@@ -73,10 +73,10 @@ Module modFluidCalculations
         Else
             ' And binds tighter than Or, so the limit is 300 ft/sec, 250 at ID 0.958 in or less,
             ' and 175 at 0.547 in or less.
-            fAttribute = dblVelValue > MAX_GAS_VEL Or ConvertPipeID_To("in", SensorHead) <= 1.51 And dblVelValue > MAX_1_5_GAS_VEL Or _
+            fVelocityHigh = dblVelValue > MAX_GAS_VEL Or ConvertPipeID_To("in", SensorHead) <= 1.51 And dblVelValue > MAX_1_5_GAS_VEL Or _
                         ConvertPipeID_To("in", SensorHead) <= 0.958 And dblVelValue > MAX_1_GAS_VEL Or ConvertPipeID_To("in", SensorHead) <= 0.743 And _
                         dblVelValue > MAX_3_4_GAS_VEL Or ConvertPipeID_To("in", SensorHead) <= 0.547 And dblVelValue > MAX_1_2_GAS_VEL
-            If fAttribute Then
+            If fVelocityHigh Then
                 strAnswer = "Velocity High"
                 cMeters.ApplicationSuitability = False
             Else
